@@ -1,0 +1,592 @@
+Imports System.IO
+Imports System.ComponentModel
+
+Imports Xceed.Zip
+Imports Xceed.FileSystem
+
+Public Class frmProgress
+    ''' <summary>
+    ''' 7 means no day is scheduled. 0 to 6 follow DayOfWeek.
+    ''' </summary>
+    Private BackupDayFormatted As Integer = 7
+    Private BackupTimeFormatted As String = ""
+    Private BackupDrive As String = ""
+    Private DoContacts As Boolean = False
+    Private DoDocuments As Boolean = False
+    Private DoFavorites As Boolean = False
+    Private DoMusic As Boolean = False
+    Private DoPictures As Boolean = False
+
+    Private BackupTime As String = ""
+    Private LastBackup As String = ""
+    Private bCancelBackup As Boolean = False
+
+    Private WithEvents zEvents As ZipEvents = New ZipEvents
+    Private z_main As ZipArchive
+
+    ''' <summary>
+    ''' Each event appends three lines: code (0 for success, 1 for cancel or error), timestamp, and
+    ''' text.
+    ''' </summary>
+    Public Sub WriteEvent(ByVal sEvent As String, ByVal iCode As Integer)
+        Dim sBase As String = Application.StartupPath & "\" & Environment.UserName & "\"
+        Dim sText As StreamWriter = File.AppendText(sBase & Environment.UserName & "-History.dat")
+        sText.WriteLine(iCode)
+        sText.WriteLine(Now())
+        sText.WriteLine(sEvent)
+        sText.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The line order here must match ReadSettings: day, formatted time, drive, five folder flags,
+    ''' last backup, display time. The flags are written as True/False text.
+    ''' </summary>
+    Public Sub WriteSettings()
+        Dim sBase As String = Application.StartupPath & "\" & Environment.UserName & "\"
+        If File.Exists(sBase & Environment.UserName & ".dat") = True Then
+            Try
+                File.Delete(sBase & Environment.UserName & ".dat")
+            Catch
+                MsgBox("An error was encountered trying to reset the settings file for CinchBack.  Ensure you are logged in with the proper permissions in Windows while running the program." & vbNewLine & vbNewLine & "Scheduled backups and other options in CinchBack will not work properly without settings being reset and saved.", vbCritical, "Error")
+                Exit Sub
+            Finally
+
+            End Try
+        End If
+
+        Dim sText As StreamWriter = New StreamWriter(sBase & Environment.UserName & ".dat")
+
+        sText.WriteLine(BackupDayFormatted)
+        sText.WriteLine(BackupTimeFormatted)
+        sText.WriteLine(BackupDrive)
+        sText.WriteLine(DoContacts)
+        sText.WriteLine(DoDocuments)
+        sText.WriteLine(DoFavorites)
+        sText.WriteLine(DoMusic)
+        sText.WriteLine(DoPictures)
+        sText.WriteLine(LastBackup)
+        sText.WriteLine(BackupTime)
+
+        sText.Close()
+
+    End Sub
+
+    Private Sub SetIconText()
+        Dim sDDay As String = ""
+
+        Select Case BackupDayFormatted
+            Case 0
+                sDDay = "Sunday"
+            Case 1
+                sDDay = "Monday"
+            Case 2
+                sDDay = "Tuesday"
+            Case 3
+                sDDay = "Wednesday"
+            Case 4
+                sDDay = "Thursday"
+            Case 5
+                sDDay = "Friday"
+            Case 6
+                sDDay = "Saturday"
+            Case Else
+                sDDay = "NS"
+        End Select
+
+        If sDDay = "NS" Then
+            niMain.Text = "CinchBack Scheduler"
+            Exit Sub
+        Else
+            niMain.Text = "Next Backup - " & sDDay & " at " & BackupTime
+        End If
+
+
+    End Sub
+
+    ''' <summary>
+    ''' Runs on every one-second tick. A backup starts only when the weekday matches and the current
+    ''' time, formatted as HH:mm:ss on a 24-hour clock, equals the stored time exactly (e.g.
+    ''' "14:05:00"). The backup then runs inside this tick.
+    ''' </summary>
+    Private Sub count(ByVal MyObject As Object, ByVal myEventArgs As System.EventArgs)
+
+        ' SetIconText shows this plain text only when the stored day is outside 0 to 6, so it
+        ' means no backup is scheduled.
+        If niMain.Text = "CinchBack Scheduler" Then Exit Sub
+        ' DayOfWeek counts Sunday as 0 through Saturday as 6, the same numbering SetIconText uses.
+        ' The default 7 never matches.
+        If BackupDayFormatted <> Now.DayOfWeek Then Exit Sub
+
+        Dim sTime(4) As String
+        Dim sVal As String
+
+        sTime(0) = Format(DateTime.Now.Hour, "00")
+        sTime(1) = ":"
+        sTime(2) = Format(DateTime.Now.Minute, "00")
+        sTime(3) = ":"
+        sTime(4) = Format(Now.Second, "00")
+
+        sVal = sTime(0) & sTime(1) & sTime(2) & sTime(3) & sTime(4)
+
+        If BackupTimeFormatted = sVal Then
+            DoFullBackup()
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Values are converted implicitly from text, so each line must hold the type written by
+    ''' WriteSettings. With no file, the day defaults to 7, meaning nothing is scheduled.
+    ''' </summary>
+    Private Sub ReadSettings()
+        ' Read all settings.
+        Dim sBase As String = Application.StartupPath & "\" & Environment.UserName & "\"
+        If File.Exists(sBase & Environment.UserName & ".dat") = True Then
+            Dim sText As StreamReader = New StreamReader(sBase & Environment.UserName & ".dat")
+
+            BackupDayFormatted = sText.ReadLine
+            BackupTimeFormatted = sText.ReadLine
+            BackupDrive = sText.ReadLine
+            DoContacts = sText.ReadLine
+            DoDocuments = sText.ReadLine
+            DoFavorites = sText.ReadLine
+            DoMusic = sText.ReadLine
+            DoPictures = sText.ReadLine
+            LastBackup = sText.ReadLine
+            BackupTime = sText.ReadLine
+
+            sText.Close()
+        Else
+            BackupDayFormatted = 7
+            BackupDrive = ""
+            BackupTime = ""
+            BackupTimeFormatted = ""
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Runs on the UI thread. The DoEvents calls in the Xceed event handlers keep the form
+    ''' responsive, and they let a Cancel click set bCancelBackup while the copy is running.
+    ''' </summary>
+    Public Sub DoFullBackup()
+
+        ' Clears any cancel left over from the previous run. Exit is disabled until the backup
+        ' finishes.
+        bCancelBackup = False
+        ms1Exit.Enabled = False
+
+        ''' Run the backup
+
+        Licenser.LicenseKey = "YOUR-XCEED-LICENSE-KEY"
+
+        ' Get folders
+        Dim pContacts As String = "" ' My Contacts
+        Dim pDocs As String = "" ' My Documents
+        Dim pFav As String = "" ' My Favourites
+        Dim pMusic As String = "" ' My Music
+        Dim pPics As String = "" ' My Pictures
+
+        Dim bakfiledrv As String = ""
+        bakfiledrv = BackupDrive
+        niMain.Text = "CinchBack - Scheduled Backup in Progress"
+
+        popW1.MsgImageIndex = 0
+        popW1.Message = "Scheduled Backup Operation Started"
+        popW1.Show()
+
+        Dim zf7 As New DiskFile(Trim(bakfiledrv) & Environment.UserName & "-Backup.cbac")
+        If zf7.Exists() = True Then
+            zf7.Delete()
+        End If
+
+        ' Create the empty zip archive.
+        Me.z_main = New ZipArchive(zf7)
+
+        Me.z_main.DefaultEncryptionPassword = "YOUR-ARCHIVE-PASSWORD"
+        Me.z_main.DefaultEncryptionMethod = EncryptionMethod.WinZipAes
+        Me.z_main.DefaultEncryptionStrength = 256
+
+        Try
+            If DoContacts = True Then
+                picContacts.Visible = True
+                lblMain.Text = "Working on My Contacts..."
+                lblMain.Refresh()
+                pbMain.Value = 0
+                pContacts = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
+
+                pContacts = Mid(pContacts, 1, Len(pContacts) - 7) & "Contacts"
+                Dim dfcontacts As DiskFolder = New DiskFolder(pContacts)
+                Dim zf2Contacts As ZippedFolder = New ZippedFolder(zf7, "\Contacts")
+                dfcontacts.CopyFilesTo(zEvents, Me.z_main, zf2Contacts, True, True)
+
+            End If
+
+            Application.DoEvents()
+            picContacts.Visible = False
+
+            If DoDocuments = True Then
+                picDocuments.Visible = True
+                lblMain.Text = "Working on My Documents..."
+                lblMain.Refresh()
+                pbMain.Value = 0
+                pDocs = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+
+                Dim dfdocs As DiskFolder = New DiskFolder(pDocs)
+                Dim zf2docs As ZippedFolder = New ZippedFolder(zf7, "\Documents")
+                dfdocs.CopyFilesTo(zEvents, Me.z_main, zf2docs, True, True)
+
+            End If
+            Application.DoEvents()
+            picDocuments.Visible = False
+
+            If DoFavorites = True Then
+                picFavorites.Visible = True
+
+                lblMain.Text = "Working on My Favourites..."
+                lblMain.Refresh()
+
+                pbMain.Value = 0
+
+                pFav = Environment.GetFolderPath(Environment.SpecialFolder.Favorites)
+
+                Dim dffavourites As DiskFolder = New DiskFolder(pFav)
+                Dim zf2favourites As ZippedFolder = New ZippedFolder(zf7, "\Favorites")
+                dffavourites.CopyFilesTo(zEvents, Me.z_main, zf2favourites, True, True)
+
+            End If
+            Application.DoEvents()
+            picFavorites.Visible = False
+
+            If DoMusic = True Then
+                picMusic.Visible = True
+
+                lblMain.Text = "Working on My Music..."
+                lblMain.Refresh()
+                pbMain.Value = 0
+                pMusic = Environment.GetFolderPath(Environment.SpecialFolder.MyMusic)
+
+                Dim dfmusic As DiskFolder = New DiskFolder(pMusic)
+                Dim zf2music As ZippedFolder = New ZippedFolder(zf7, "\Music")
+                dfmusic.CopyFilesTo(zEvents, Me.z_main, zf2music, True, True)
+
+            End If
+            Application.DoEvents()
+            picMusic.Visible = False
+            If DoPictures = True Then
+                picPictures.Visible = True
+
+                lblMain.Text = "Working on My Pictures..."
+                lblMain.Refresh()
+
+                pbMain.Value = 0
+                pPics = Environment.GetFolderPath(Environment.SpecialFolder.MyPictures)
+
+                Dim dfpictures As DiskFolder = New DiskFolder(pPics)
+                Dim zf2pictures As ZippedFolder = New ZippedFolder(zf7, "\Pictures")
+                dfpictures.CopyFilesTo(zEvents, Me.z_main, zf2pictures, True, True)
+
+
+            End If
+            Application.DoEvents()
+
+            picPictures.Visible = False
+
+            ' Is there a custom folder file?
+
+            Dim sSourceBase As String = Application.StartupPath & "\" & Environment.UserName & "\"
+
+            Dim sUserFolder As String = ""
+            Dim sFolderName As String = ""
+
+            Dim bExist As Boolean
+            bExist = System.IO.Directory.Exists(sSourceBase & "\CINCHBACKINTERNAL\")
+            If bExist = False Then
+                System.IO.Directory.CreateDirectory(sSourceBase & "\CINCHBACKINTERNAL\")
+            End If
+
+            ' Custom folders are recorded as triples of user name, archive folder name and source
+            ' path. Special folders are recorded as user name, path without root, and label. This
+            ' file is added to the archive last.
+            Dim sInternalFolderList As StreamWriter = New StreamWriter(sSourceBase & "\CINCHBACKINTERNAL\CinchBack-Folders.dat")
+
+            If File.Exists(sSourceBase & Environment.UserName & "-Folders.dat") = True Then
+
+                Dim sFoldersList As StreamReader = New StreamReader(sSourceBase & Environment.UserName & "-Folders.dat")
+
+                While sFoldersList.Peek() <> -1
+                    sUserFolder = sFoldersList.ReadLine()
+                    picUserFolder.Visible = True
+                    lblMain.Text = "Working on " & sUserFolder & "..."
+                    lblMain.Refresh()
+
+                    pbMain.Value = 0
+
+                    ' Drops the first three characters (the drive root) and the last one, so each
+                    ' line is expected to end with a backslash. For example, "D:\Projects\" (12
+                    ' characters) gives Mid(…, 4, 8) = "Projects".
+                    sFolderName = Mid(sUserFolder, 4, Len(sUserFolder) - 4)
+
+                    Dim dfUserFolder As DiskFolder = New DiskFolder(sUserFolder)
+                    Dim zf2UserFolder As ZippedFolder = New ZippedFolder(zf7, "\" & sFolderName)
+                    dfUserFolder.CopyFilesTo(zEvents, Me.z_main, zf2UserFolder, True, True)
+
+                    sInternalFolderList.WriteLine(Environment.UserName)
+                    sInternalFolderList.WriteLine(sFolderName)
+                    sInternalFolderList.WriteLine(sUserFolder)
+
+
+                End While
+
+                sFoldersList.Close()
+
+            End If
+            Application.DoEvents()
+            picUserFolder.Visible = False
+
+            lblMain.Text = "Closing and completing backup..."
+            lblMain.Refresh()
+
+            If DoContacts = True Then
+                sInternalFolderList.WriteLine(Environment.UserName)
+                sInternalFolderList.WriteLine(Mid(pContacts, 4, Len(pContacts) - 3))
+                sInternalFolderList.WriteLine("My Contacts")
+            End If
+            If DoDocuments = True Then
+                sInternalFolderList.WriteLine(Environment.UserName)
+                sInternalFolderList.WriteLine(Mid(pDocs, 4, Len(pDocs) - 3))
+                sInternalFolderList.WriteLine("My Documents")
+            End If
+            If DoFavorites = True Then
+                sInternalFolderList.WriteLine(Environment.UserName)
+                sInternalFolderList.WriteLine(Mid(pFav, 4, Len(pFav) - 3))
+                sInternalFolderList.WriteLine("My Favorites")
+            End If
+            If DoMusic = True Then
+                sInternalFolderList.WriteLine(Environment.UserName)
+                sInternalFolderList.WriteLine(Mid(pMusic, 4, Len(pMusic) - 3))
+                sInternalFolderList.WriteLine("My Music")
+
+            End If
+            If DoPictures = True Then
+                sInternalFolderList.WriteLine(Environment.UserName)
+                sInternalFolderList.WriteLine(Mid(pPics, 4, Len(pPics) - 3))
+                sInternalFolderList.WriteLine("My Pictures")
+            End If
+
+            ' Must be closed before the folder is copied, so the list is complete and no longer
+            ' held open.
+            sInternalFolderList.Close()
+
+            Dim dfDONE As DiskFolder = New DiskFolder(sSourceBase & "\CINCHBACKINTERNAL\")
+            Dim zfDONE As ZippedFolder = New ZippedFolder(zf7, "\CINCHBACKINTERNAL")
+            dfDONE.CopyFilesTo(zEvents, Me.z_main, zfDONE, True, True)
+
+            ' LastBackup changes only on success. It is persisted by WriteSettings at the end of
+            ' this method.
+            LastBackup = "Last Backup: " & Now()
+            WriteEvent("Successful Backup", 0)
+
+        Catch oran As Exception
+
+            ' The catch looks at InnerException, so the abort thrown from ByteProgression is
+            ' expected to arrive wrapped in the exception that CopyFilesTo raises. Any other
+            ' failure is reported as a drive error.
+            If TypeOf oran.InnerException Is frmProgress.CustomAbortException Then
+                popW1.MsgImageIndex = 2
+                popW1.Message = "User Cancelled Scheduled Backup"
+                popW1.Show()
+                WriteEvent("User Cancelled Backup", 1)
+            Else
+                popW1.MsgImageIndex = 1
+                popW1.Message = "Scheduled Backup Error - Check Backup Drive"
+                popW1.Show()
+                WriteEvent("Backup Error - Check Backup Drive", 1)
+            End If
+
+        End Try
+
+        Application.DoEvents()
+
+        SetIconText()
+        Me.Hide()
+        ' Rewriting the settings file also raises fs1.Changed, which rereads it.
+        WriteSettings()
+
+        ms1Exit.Enabled = True
+    End Sub
+
+    Private Sub frmProgress_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
+        Application.DoEvents()
+        picMain.Refresh()
+    End Sub
+
+    Private Sub frmProgress_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
+        Application.DoEvents()
+        picMain.Refresh()
+    End Sub
+
+    Private Sub frmProgress_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        ' Make sure only one copy of scheduling can be run.
+        If Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName).Length > 1 Then
+            Application.Exit()
+        End If
+
+        Dim bExist As Boolean
+        Dim sBaseFolder As String = Application.StartupPath & "\" & Environment.UserName & "\"
+
+
+        Try
+            bExist = System.IO.Directory.Exists(sBaseFolder)
+            If bExist = False Then
+                System.IO.Directory.CreateDirectory(sBaseFolder)
+            End If
+
+        Catch
+            MsgBox("An error was encountered trying to create a required folder needed for CinchBack Scheduler to operate properly.  Ensure you are logged in with the proper permissions in Windows while running the program." & vbNewLine & vbNewLine & "CinchBack Scheduler will now shut down.", vbCritical, "Error")
+            End
+        Finally
+        End Try
+
+        ' Narrows the watcher to this user's settings file. SynchronizingObject is the form, so
+        ' Changed runs on the UI thread.
+        fs1.Path = Application.StartupPath & "\" & Environment.UserName & "\"
+        fs1.Filter = Environment.UserName & ".dat"
+
+        ' Reading and then writing straight away rewrites the file in the current line order,
+        ' using the defaults when it was missing.
+        ReadSettings()
+        WriteSettings()
+
+        SetIconText()
+
+        ' A one-second interval matches the second-resolution time comparison in count.
+        AddHandler Timer1.Tick, New EventHandler(AddressOf Me.count)
+        Timer1.Interval = 1000
+
+        Timer1.Start()
+    End Sub
+
+    Private Sub frmProgress_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.LostFocus
+        Application.DoEvents()
+        picMain.Refresh()
+    End Sub
+
+    Private Sub frmProgress_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
+        Application.DoEvents()
+        picMain.Refresh()
+    End Sub
+
+    Private Sub cmdHide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHide.Click
+        niMain.ShowBalloonTip(10000, "CinchBack Scheduled Backup", "Scheduled Backup progress hidden.  Double click this icon to show it again.", ToolTipIcon.Info)
+        ShowInTaskbar = False
+        Me.Hide()
+        Application.DoEvents()
+    End Sub
+
+    Private Sub fs1_Changed(ByVal sender As Object, ByVal e As System.IO.FileSystemEventArgs) Handles fs1.Changed
+        ReadSettings()
+        SetIconText()
+    End Sub
+
+    Private Sub niMain_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles niMain.Click
+
+    End Sub
+
+    Private Sub niMain_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles niMain.DoubleClick
+        Application.DoEvents()
+        ' The progress window can only be brought back while a backup is running.
+        If niMain.Text = "CinchBack - Scheduled Backup in Progress" Then
+            ShowInTaskbar = True
+            Me.Show()
+            Me.WindowState = FormWindowState.Normal
+            Me.Refresh()
+            Application.DoEvents()
+            Me.Refresh()
+            pbMain.Refresh()
+            lblMain.Refresh()
+            picMain.Refresh()
+
+        End If
+    End Sub
+
+    Private Sub zEvents_BuildingZipByteProgression(ByVal sender As Object, ByVal e As Xceed.FileSystem.ByteProgressionEventArgs) Handles zEvents.BuildingZipByteProgression
+        Application.DoEvents()
+
+    End Sub
+
+    Private Sub zEvents_BuildingZipItemProgression(ByVal sender As Object, ByVal e As Xceed.FileSystem.ItemProgressionEventArgs) Handles zEvents.BuildingZipItemProgression
+        Application.DoEvents()
+    End Sub
+
+    Friend Class CustomAbortException
+        Inherits Exception
+    End Class
+
+    Private Sub zEvents_ByteProgression(ByVal sender As Object, ByVal e As Xceed.FileSystem.ByteProgressionEventArgs) Handles zEvents.ByteProgression
+        ' A cancel takes effect only at the next byte progression event. Throwing here is what
+        ' stops CopyFilesTo.
+        If bCancelBackup = True Then
+            Throw New CustomAbortException
+        End If
+        ' The percent is 0 to 100, which matches the progress bar's default range. It covers the
+        ' current CopyFilesTo call only, which is why the bar is reset before each folder.
+        pbMain.Value = e.AllFilesBytes.Percent
+        Application.DoEvents()
+    End Sub
+
+    Private Sub zEvents_GatheringZipContentByteProgression(ByVal sender As Object, ByVal e As Xceed.FileSystem.ByteProgressionEventArgs) Handles zEvents.GatheringZipContentByteProgression
+        Application.DoEvents()
+    End Sub
+
+    Private Sub zEvents_ItemException(ByVal sender As Object, ByVal e As Xceed.FileSystem.ItemExceptionEventArgs) Handles zEvents.ItemException
+        ' A file that fails is skipped and the copy goes on. The run still logs "Successful
+        ' Backup" when the rest completes.
+        e.Action = ItemExceptionAction.Ignore
+        Application.DoEvents()
+    End Sub
+
+    Private Sub zEvents_ItemProgression(ByVal sender As Object, ByVal e As Xceed.FileSystem.ItemProgressionEventArgs) Handles zEvents.ItemProgression
+        Application.DoEvents()
+    End Sub
+
+    Private Sub zEvents_ScanningFolder(ByVal sender As Object, ByVal e As Xceed.FileSystem.ScanningFolderEventArgs) Handles zEvents.ScanningFolder
+        Application.DoEvents()
+    End Sub
+
+    Private Sub niMain_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles niMain.MouseUp
+        ' Show menu only on right click, dont do anything otherwise.
+        If e.Button = Windows.Forms.MouseButtons.Right Then
+            Application.DoEvents()
+
+            ' No menu is shown while a backup is running. Exit is also disabled during that time.
+            If niMain.Text = "CinchBack - Scheduled Backup in Progress" Then
+            Else
+                ms1.Show()
+            End If
+
+        End If
+
+    End Sub
+
+    Private Sub ms1Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ms1Exit.Click
+        Dim ans As Long
+        ans = MsgBox("Any scheduled backups will not be performed if the CinchBack Scheduler is shut down." & vbNewLine & vbNewLine & "Shut down the Scheduler anyway?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Shut Down")
+        ' MsgBox returns 1 for OK.
+        If ans = 1 Then
+            Me.Close()
+        Else : Exit Sub
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Only sets the flag. The copy stops at its next progress event.
+    ''' </summary>
+    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+        bCancelBackup = True
+        lblMain.Text = "Cancelling Backup...please wait..."
+        cmdCancel.Enabled = False
+        cmdHide.Enabled = False
+    End Sub
+
+End Class
