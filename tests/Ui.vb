@@ -1,0 +1,111 @@
+''' <summary>
+''' Test helpers. Every test body runs on one thread, since Mono's WinForms keeps a message queue
+''' per thread; modal dialogs are answered from a timer, as a user would answer them.
+''' </summary>
+Public Module Ui
+    Private ReadOnly work As New System.Collections.Concurrent.BlockingCollection(Of Action)
+    Private ReadOnly uiThread As Threading.Thread = StartThread()
+
+    Private Function StartThread() As Threading.Thread
+        Dim t As New Threading.Thread(Sub()
+                                          For Each job In work.GetConsumingEnumerable()
+                                              job()
+                                          Next
+                                      End Sub)
+        t.IsBackground = True
+        t.SetApartmentState(Threading.ApartmentState.STA)
+        t.Start()
+        Return t
+    End Function
+
+    Public Sub Run(ByVal body As Action)
+        Dim failure As Exception = Nothing
+        Dim done As New Threading.ManualResetEventSlim()
+        work.Add(Sub()
+                     Try
+                         body()
+                     Catch ex As Exception
+                         failure = ex
+                     Finally
+                         done.Set()
+                     End Try
+                 End Sub)
+        If Not done.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("The test is still waiting, most likely on a dialog.")
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    ''' <summary>Hands the next modal dialog to answer, which must close it.</summary>
+    Public Sub OnDialog(ByVal answer As Action(Of Form))
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim forms(Application.OpenForms.Count - 1) As Form
+                               CType(Application.OpenForms, ICollection).CopyTo(forms, 0)
+                               For i As Integer = forms.Length - 1 To 0 Step -1
+                                   If forms(i).Modal AndAlso forms(i).Visible Then
+                                       t.Dispose()
+                                       answer(forms(i))
+                                       Return
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
+    ''' <summary>Clicks the button of that text (without its "&amp;") on the next modal dialog.</summary>
+    Public Sub Answer(ByVal buttonText As String, Optional ByVal seen As Action(Of Form) = Nothing)
+        OnDialog(Sub(f)
+                     If seen IsNot Nothing Then seen(f)
+                     Click(f, buttonText)
+                 End Sub)
+    End Sub
+
+    Public Sub Click(ByVal parent As Control, ByVal buttonText As String)
+        Dim b As Button = FindButton(parent, buttonText)
+        If b Is Nothing Then Throw New InvalidOperationException("No button " & buttonText & " on " & parent.Text)
+        b.PerformClick()
+    End Sub
+
+    Private Function FindButton(ByVal parent As Control, ByVal buttonText As String) As Button
+        For Each c As Control In parent.Controls
+            If TypeOf c Is Button AndAlso c.Text.Replace("&", "") = buttonText Then Return DirectCast(c, Button)
+            Dim inner As Button = FindButton(c, buttonText)
+            If inner IsNot Nothing Then Return inner
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>The per-user folder beside the programs, with a trailing separator.</summary>
+    Public ReadOnly Property UserFolder As String
+        Get
+            Return Path.Combine(Application.StartupPath, Environment.UserName) & Path.DirectorySeparatorChar
+        End Get
+    End Property
+
+    Public Sub ClearUserFolder()
+        If Directory.Exists(UserFolder) Then Directory.Delete(UserFolder, True)
+        Directory.CreateDirectory(UserFolder)
+    End Sub
+
+    ''' <summary>A new empty folder under the test home, with a trailing separator.</summary>
+    Public Function NewFolder(ByVal name As String) As String
+        Dim folder As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), name)
+        If Directory.Exists(folder) Then Directory.Delete(folder, True)
+        Directory.CreateDirectory(folder)
+        Return folder & Path.DirectorySeparatorChar
+    End Function
+
+    Public Function ReadLines(ByVal file As String) As String()
+        If Not IO.File.Exists(file) Then Return New String() {}
+        Return IO.File.ReadAllLines(file)
+    End Function
+
+    ''' <summary>A new frmMain as the program starts it, its evaluation notice answered.</summary>
+    Public Function StartMain(Optional ByVal noticeSeen As Action(Of Form) = Nothing) As CinchBack.frmMain
+        CinchBack.My.Forms.frmMain = Nothing
+        Answer("Close", noticeSeen)
+        Dim main As CinchBack.frmMain = CinchBack.My.Forms.frmMain
+        main.Show()
+        Application.DoEvents()
+        Return main
+    End Function
+End Module
