@@ -25,23 +25,20 @@ Public Class SchedulerTests
     <Fact>
     Public Sub StartShowsNextBackupAndRereadsTheSettingsFile()
         Ui.Run(Sub()
-                   Try
-                       If Directory.Exists(UserFolder) Then Directory.Delete(UserFolder, True)
-                       Dim tray As CBAuto.frmProgress = StartScheduler()
-                       Assert.Equal("CinchBack Scheduler", tray.niMain.Text)
-                       Assert.Equal("7", ReadLines(SettingsFile)(0))
+                   If Directory.Exists(UserFolder) Then Directory.Delete(UserFolder, True)
+                   Dim tray As CBAuto.frmProgress = StartScheduler()
+                   Assert.Equal("CinchBack Scheduler", tray.niMain.Text)
+                   Assert.Equal("7", ReadLines(SettingsFile)(0))
 
-                       Threading.Thread.Sleep(1100)
-                       File.WriteAllLines(SettingsFile, {"2", "13:30:00", "/backup/", "False", "True", "False", "False", "False", "", "01:30 PM"})
-                       WaitFor(Function() tray.niMain.Text <> "CinchBack Scheduler")
-                       Assert.Equal("Next Backup - Tuesday at 01:30 PM", tray.niMain.Text)
+                   ' The watcher tells a change by the file time, to the second.
+                   Threading.Thread.Sleep(1100)
+                   File.WriteAllLines(SettingsFile, {"2", "13:30:00", "/backup/", "False", "True", "False", "False", "False", "", "01:30 PM"})
+                   WaitFor(Function() tray.niMain.Text <> "CinchBack Scheduler")
+                   Assert.Equal("Next Backup - Tuesday at 01:30 PM", tray.niMain.Text)
 
-                       tray = StartScheduler()
-                       Assert.Equal("Next Backup - Tuesday at 01:30 PM", tray.niMain.Text)
-                       Assert.Equal(10, ReadLines(SettingsFile).Length)
-                   Finally
-                       CBAuto.My.Forms.frmProgress = Nothing
-                   End Try
+                   tray = StartScheduler()
+                   Assert.Equal("Next Backup - Tuesday at 01:30 PM", tray.niMain.Text)
+                   Assert.Equal(10, ReadLines(SettingsFile).Length)
                End Sub)
     End Sub
 

@@ -5,9 +5,14 @@
 Public Module Ui
     Private ReadOnly work As New System.Collections.Concurrent.BlockingCollection(Of Action)
     Private ReadOnly uiThread As Threading.Thread = StartThread()
+    ''' <summary>The timers of WhenShown that have not acted yet; a test leaves none behind.</summary>
+    Private ReadOnly waiting As New List(Of Timer)
 
     Private Function StartThread() As Threading.Thread
         Dim t As New Threading.Thread(Sub()
+                                          ' The pointer stays off the centred windows: Mono hands pointer moves
+                                          ' over a window that has just closed to the disposed form.
+                                          Cursor.Position = New Point(0, 0)
                                           For Each job In work.GetConsumingEnumerable()
                                               job()
                                           Next
@@ -27,6 +32,20 @@ Public Module Ui
                      Catch ex As Exception
                          failure = ex
                      Finally
+                         For Each t As Timer In waiting
+                             t.Dispose()
+                         Next
+                         waiting.Clear()
+                         ' Each test leaves no window behind. Mono's NotifyIcon does not join the
+                         ' form's components, so the tray icons are disposed here: Mono fails on an
+                         ' icon with a balloon that is only finalized when the process ends.
+                         Dim forms(Application.OpenForms.Count - 1) As Form
+                         CType(Application.OpenForms, ICollection).CopyTo(forms, 0)
+                         For Each f As Form In forms
+                             If TypeOf f Is CinchBack.frmMain Then DirectCast(f, CinchBack.frmMain).niMain.Dispose()
+                             If TypeOf f Is CBAuto.frmProgress Then DirectCast(f, CBAuto.frmProgress).niMain.Dispose()
+                             f.Dispose()
+                         Next
                          done.Set()
                      End Try
                  End Sub)
@@ -34,29 +53,36 @@ Public Module Ui
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
-    ''' <summary>Hands the next modal dialog to answer, which must close it.</summary>
-    Public Sub OnDialog(ByVal answer As Action(Of Form))
-        Dim t As New Timer With {.Interval = 50}
+    ''' <summary>
+    ''' Once a visible form that accepts takes is open, hands the newest such form to act. It acts
+    ''' only on a form seen on two ticks in a row, so never while the form is still being made.
+    ''' </summary>
+    Public Sub WhenShown(ByVal accepts As Func(Of Form, Boolean), ByVal act As Action(Of Form))
+        Dim t As New Timer With {.Interval = 20}
+        Dim candidate As Form = Nothing
         AddHandler t.Tick, Sub()
                                Dim forms(Application.OpenForms.Count - 1) As Form
                                CType(Application.OpenForms, ICollection).CopyTo(forms, 0)
-                               For i As Integer = forms.Length - 1 To 0 Step -1
-                                   If forms(i).Modal AndAlso forms(i).Visible Then
-                                       t.Dispose()
-                                       answer(forms(i))
-                                       Return
-                                   End If
-                               Next
+                               Dim found As Form = Array.FindLast(forms, Function(f) f.Visible AndAlso accepts(f))
+                               If found Is Nothing OrElse found IsNot candidate Then
+                                   candidate = found
+                                   Return
+                               End If
+                               t.Dispose()
+                               waiting.Remove(t)
+                               act(found)
                            End Sub
+        waiting.Add(t)
         t.Start()
     End Sub
 
-    ''' <summary>Clicks the button of that text (without its "&amp;") on the next modal dialog.</summary>
+    ''' <summary>Clicks the button of that text (without its "&amp;") on the next modal dialog that has one.</summary>
     Public Sub Answer(ByVal buttonText As String, Optional ByVal seen As Action(Of Form) = Nothing)
-        OnDialog(Sub(f)
-                     If seen IsNot Nothing Then seen(f)
-                     Click(f, buttonText)
-                 End Sub)
+        WhenShown(Function(f) f.Modal AndAlso FindButton(f, buttonText) IsNot Nothing,
+                  Sub(f)
+                      If seen IsNot Nothing Then seen(f)
+                      Click(f, buttonText)
+                  End Sub)
     End Sub
 
     Public Sub Click(ByVal parent As Control, ByVal buttonText As String)

@@ -203,7 +203,7 @@ Public Class frmProgress
         ' Create the empty zip archive.
         Me.z_main = New ZipArchive(zf7)
 
-        Me.z_main.DefaultEncryptionPassword = "YOUR-ARCHIVE-PASSWORD"
+        Me.z_main.DefaultEncryptionPassword = "YOUR-BACKUP-ARCHIVE-PASSWORD"
         Me.z_main.DefaultEncryptionMethod = EncryptionMethod.WinZipAes
         Me.z_main.DefaultEncryptionStrength = 256
 
@@ -217,7 +217,7 @@ Public Class frmProgress
 
                 pContacts = Mid(pContacts, 1, Len(pContacts) - 7) & "Contacts"
                 Dim dfcontacts As DiskFolder = New DiskFolder(pContacts)
-                Dim zf2Contacts As ZippedFolder = New ZippedFolder(zf7, "\Contacts")
+                Dim zf2Contacts As ZippedFolder = New ZippedFolder(zf7, Mid(pContacts, 4, Len(pContacts) - 3))
                 dfcontacts.CopyFilesTo(zEvents, Me.z_main, zf2Contacts, True, True)
 
             End If
@@ -233,7 +233,7 @@ Public Class frmProgress
                 pDocs = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
 
                 Dim dfdocs As DiskFolder = New DiskFolder(pDocs)
-                Dim zf2docs As ZippedFolder = New ZippedFolder(zf7, "\Documents")
+                Dim zf2docs As ZippedFolder = New ZippedFolder(zf7, Mid(pDocs, 4, Len(pDocs) - 3))
                 dfdocs.CopyFilesTo(zEvents, Me.z_main, zf2docs, True, True)
 
             End If
@@ -251,7 +251,7 @@ Public Class frmProgress
                 pFav = Environment.GetFolderPath(Environment.SpecialFolder.Favorites)
 
                 Dim dffavourites As DiskFolder = New DiskFolder(pFav)
-                Dim zf2favourites As ZippedFolder = New ZippedFolder(zf7, "\Favorites")
+                Dim zf2favourites As ZippedFolder = New ZippedFolder(zf7, Mid(pFav, 4, Len(pFav) - 3))
                 dffavourites.CopyFilesTo(zEvents, Me.z_main, zf2favourites, True, True)
 
             End If
@@ -267,7 +267,7 @@ Public Class frmProgress
                 pMusic = Environment.GetFolderPath(Environment.SpecialFolder.MyMusic)
 
                 Dim dfmusic As DiskFolder = New DiskFolder(pMusic)
-                Dim zf2music As ZippedFolder = New ZippedFolder(zf7, "\Music")
+                Dim zf2music As ZippedFolder = New ZippedFolder(zf7, Mid(pMusic, 4, Len(pMusic) - 3))
                 dfmusic.CopyFilesTo(zEvents, Me.z_main, zf2music, True, True)
 
             End If
@@ -283,7 +283,7 @@ Public Class frmProgress
                 pPics = Environment.GetFolderPath(Environment.SpecialFolder.MyPictures)
 
                 Dim dfpictures As DiskFolder = New DiskFolder(pPics)
-                Dim zf2pictures As ZippedFolder = New ZippedFolder(zf7, "\Pictures")
+                Dim zf2pictures As ZippedFolder = New ZippedFolder(zf7, Mid(pPics, 4, Len(pPics) - 3))
                 dfpictures.CopyFilesTo(zEvents, Me.z_main, zf2pictures, True, True)
 
 

@@ -465,7 +465,7 @@ Public Class frmMain
         z_main = New ZipArchive(backupFile)
         ' These defaults apply to every file added through z_main. Restore must open the archive
         ' with the same password and method.
-        z_main.DefaultEncryptionPassword = "YOUR-BACKUP-ENCRYPTION-PASSWORD"
+        z_main.DefaultEncryptionPassword = "YOUR-BACKUP-ARCHIVE-PASSWORD"
         z_main.DefaultEncryptionMethod = EncryptionMethod.WinZipAes
         z_main.DefaultEncryptionStrength = 256
 
