@@ -15,12 +15,6 @@ Public Class CinchBackTests
                End Sub)
     End Sub
 
-    Private Shared ReadOnly Property History As String
-        Get
-            Return UserFolder & Environment.UserName & "-History.dat"
-        End Get
-    End Property
-
     Private Shared ReadOnly Property Archive(ByVal drive As String) As String
         Get
             Return drive & Environment.UserName & "-Backup.cbac"
@@ -110,19 +104,6 @@ Public Class CinchBackTests
                End Sub)
     End Sub
 
-    ''' <summary>Shows frmRestore and opens the archive through its file dialog.</summary>
-    Private Shared Function OpenInRestore(ByVal file As String) As frmRestore
-        Dim restore As frmRestore = CinchBack.My.Forms.frmRestore
-        restore.Show()
-        WhenShown(Function(f) f.Modal AndAlso f.Text = restore.ofd1.Title,
-                  Sub(f)
-                      f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text = "").Text = file
-                      Click(f, "Open")
-                  End Sub)
-        Click(restore, "Open Backup")
-        Return restore
-    End Function
-
     <Fact>
     Public Sub RestorePutsTheChosenFoldersBackInTheirPlaces()
         Ui.Run(Sub()
@@ -195,6 +176,205 @@ Public Class CinchBackTests
                    Assert.Equal("Restore Error", caption)
                    Assert.Empty(restore.lvFolders.Items)
                    restore.Dispose()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingAnItemEnablesScanBackupAndScheduleAndIsSaved()
+        Ui.Run(Sub()
+                   NewFolder("Pictures")
+                   Dim music As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "Music")
+                   If Directory.Exists(music) Then Directory.Delete(music, True)
+                   Dim main As frmMain = StartMain()
+                   Choose(main)
+                   Assert.False(main.cmdScan.Enabled OrElse main.cmdBackup.Enabled OrElse main.cmdSchedule.Enabled)
+
+                   main.chkPictures.Checked = True
+                   Assert.True(main.cmdScan.Enabled AndAlso main.cmdBackup.Enabled AndAlso main.cmdSchedule.Enabled)
+                   Assert.Equal("Item Not Found", main.chkMusic.Text)
+                   Assert.False(main.chkMusic.Enabled)
+                   Assert.True(StartMain().chkPictures.Checked)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ScanCountsTheFilesAndSizeOfEachItemAndOfTheUserFolders()
+        Ui.Run(Sub()
+                   ClearUserFolder()
+                   Dim pictures As String = NewFolder("Pictures")
+                   Directory.CreateDirectory(pictures & "sub")
+                   File.WriteAllBytes(pictures & "a.bmp", New Byte(1535) {})
+                   File.WriteAllBytes(pictures & "sub/b.bmp", New Byte(511) {})
+                   Dim own As String = NewFolder("Projects")
+                   File.WriteAllBytes(own & "p.dat", New Byte(1023) {})
+                   File.WriteAllLines(UserFolder & Environment.UserName & "-Folders.dat", {own})
+                   Dim main As frmMain = StartMain()
+                   Choose(main, main.chkPictures)
+
+                   Click(main, "Scan for Items")
+                   Assert.Equal("2 Files - 2.00 KB", main.lblPictures.Text)
+                   Assert.Equal("3 Files - 3.00 KB (1 User Defined Folder)", main.sslabel2.Text)
+               End Sub)
+    End Sub
+
+    ''' <summary>Clicks a check box as the user does, so that its Click handler runs.</summary>
+    Private Shared Sub ClickBox(ByVal box As CheckBox)
+        GetType(CheckBox).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub ScheduleWritesDayTimeAndDriveForTheSchedulerAndNoScheduleClearsThem()
+        Ui.Run(Sub()
+                   ClearUserFolder()
+                   CinchBack.My.MySettings.Default.BackupDayFormatted = 7
+                   CinchBack.My.MySettings.Default.BackupDayIndex = 0
+                   CinchBack.My.MySettings.Default.BackupTimeIndex = 0
+                   NewFolder("Pictures")
+                   Dim drive As String = NewFolder("Drive")
+                   Dim main As frmMain = StartMain()
+                   Choose(main, main.chkPictures)
+
+                   WhenShown(Function(f) TypeOf f Is frmSchedule,
+                             Sub(f)
+                                 Dim schedule As frmSchedule = DirectCast(f, frmSchedule)
+                                 schedule.cbDay.SelectedItem = "Every Tuesday"
+                                 schedule.cbTime.SelectedItem = "01:30 PM"
+                                 schedule.lvDrives.Items.Clear()
+                                 schedule.lvDrives.Items.Add(drive & "   ").Selected = True
+                                 Answer("OK")
+                                 Click(schedule, "Set Scheduled Backup")
+                             End Sub)
+                   main.cmdSchedule.PerformClick()
+                   Assert.Equal({"2", "13:30:00", drive}, ReadLines(SettingsFile).Take(3))
+
+                   Answer("Yes")
+                   WhenShown(Function(f) TypeOf f Is frmSchedule,
+                             Sub(f)
+                                 Answer("OK")
+                                 ClickBox(DirectCast(f, frmSchedule).chkNo)
+                             End Sub)
+                   main.cmdSchedule.PerformClick()
+                   Assert.Equal({"7", "", ""}, ReadLines(SettingsFile).Take(3))
+
+                   Dim dayChoices As Integer = 0
+                   WhenShown(Function(f) TypeOf f Is frmSchedule,
+                             Sub(f)
+                                 Dim schedule As frmSchedule = DirectCast(f, frmSchedule)
+                                 ClickBox(schedule.chkNo)
+                                 If schedule.cbDay.Enabled AndAlso schedule.cmdSelect.Enabled Then dayChoices = schedule.cbDay.Items.Count
+                                 Click(schedule, "Cancel")
+                             End Sub)
+                   main.cmdSchedule.PerformClick()
+                   Assert.Equal(7, dayChoices)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HistoryListsTheEventsFollowsTheFileAndClears()
+        Ui.Run(Sub()
+                   ClearUserFolder()
+                   Dim log As New Class1()
+                   log.WriteEvent("Successful Backup", 0)
+                   log.WriteEvent("User Cancelled Backup", 1)
+                   Dim history As frmHistory = CinchBack.My.Forms.frmHistory
+                   history.Show()
+                   Dim items As ListView.ListViewItemCollection = history.lvHistory.Items
+                   Assert.Equal({"Successful Backup", "User Cancelled Backup"}, items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
+                   Assert.Equal({0, 1}, items.Cast(Of ListViewItem)().Select(Function(i) i.ImageIndex))
+
+                   ' The watcher tells a change by the file time, to the second.
+                   Threading.Thread.Sleep(1100)
+                   log.WriteEvent("Backup Error - Check Backup Drive", 1)
+                   WaitFor(Function() items.Count = 3)
+                   Assert.Equal(3, items.Count)
+                   Answer("OK")
+                   Click(history, "Clear History")
+                   Assert.Equal(0, items.Count)
+                   Assert.False(File.Exists(Ui.History))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AddFoldersRefusesDuplicatesAndBuiltInFoldersAndSavesTheList()
+        Ui.Run(Sub()
+                   ClearUserFolder()
+                   Dim own As String = NewFolder("Projects").TrimEnd("/"c)
+                   Dim pictures As String = NewFolder("Pictures").TrimEnd("/"c)
+                   Dim addFolders As frmAddFolders = CinchBack.My.Forms.frmAddFolders
+                   addFolders.Show()
+                   Dim refusals As New List(Of String)
+                   For Each folder As String In {own, own, pictures}
+                       addFolders.fbd1.SelectedPath = folder
+                       Answer("OK")
+                       If addFolders.lvFolders.Items.Count > 0 Then Answer("OK", Sub(f) refusals.Add(f.Text))
+                       Click(addFolders, "Add")
+                   Next
+                   Assert.Equal({own & "\"}, addFolders.lvFolders.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+                   Assert.Equal(2, refusals.Count)
+                   Assert.True(Class1.bFoldersChanged)
+
+                   addFolders.Close()
+                   Assert.Equal({own & "\"}, ReadLines(UserFolder & Environment.UserName & "-Folders.dat"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SpecialItemsListsOnlyTheMailAndBrowserFoldersFound()
+        Ui.Run(Sub()
+                   Dim data As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
+                   For Each program As String In {"Opera", "Firefox", "Microsoft"}
+                       If Directory.Exists(Path.Combine(data, program)) Then Directory.Delete(Path.Combine(data, program), True)
+                   Next
+                   Directory.CreateDirectory(Path.Combine(data, "Thunderbird"))
+                   Dim special As frmSpecial = CinchBack.My.Forms.frmSpecial
+                   special.Show()
+                   Assert.Equal({"Mozilla Thunderbird (Includes all Thunderbird Email Data) "}, special.lvFolders.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AboutRefusesACodeThatDoesNotMatchAndRestoreStaysClosed()
+        Ui.Run(Sub()
+                   Dim main As frmMain = StartMain()
+                   Dim about As frmAbout = CinchBack.My.Forms.frmAbout
+                   about.Show()
+                   Assert.StartsWith(Reflection.Assembly.GetAssembly(GetType(frmAbout)).GetName().Version.ToString(), about.lblMain.Text)
+                   Click(about, "Enter License")
+                   about.txtEmail.Text = "someone@example.com"
+                   about.txtCode.Text = "AAAA-BBBB-CCCC-DDDD"
+                   Dim refused As Boolean
+                   Answer("OK", Sub(f) refused = True)
+                   Click(about, "Verify License")
+                   Assert.True(refused)
+                   Assert.Equal("Evaluation Version - Not Licensed", about.lblLicense.Text)
+                   Assert.Equal("", about.txtEmail.Text)
+                   Assert.Equal("", CinchBack.My.MySettings.Default.Email)
+                   Assert.EndsWith("Evaluation Version", main.Text)
+
+                   Dim notice As Form = Nothing
+                   Answer("Close", Sub(f) notice = f)
+                   main.cmdRestore.PerformClick()
+                   Assert.IsType(Of frmDemo)(notice)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SettingsAreWrittenOnCloseAndTheLastBackupIsReadBackWithItsAlert()
+        Ui.Run(Sub()
+                   ClearUserFolder()
+                   NewFolder("Pictures")
+                   Dim main As frmMain = StartMain()
+                   Choose(main, main.chkPictures)
+                   Dim lastBackup As String = "Last Backup: " & Now.AddDays(-10)
+                   main.lblLastBackup.Text = lastBackup
+                   main.Close()
+                   Assert.Equal("True", ReadLines(SettingsFile)(7))
+                   Assert.Equal(lastBackup, ReadLines(SettingsFile)(8))
+
+                   CinchBack.My.MySettings.Default.LastBackup = ""
+                   main = StartMain()
+                   Assert.Equal(lastBackup, main.lblLastBackup.Text)
+                   Assert.Contains(Application.OpenForms.Cast(Of Form)(), Function(f) f.Controls.OfType(Of Label)().Any(Function(l) l.Text.StartsWith("You have not performed a backup using CinchBack in more than 10 days.")))
                End Sub)
     End Sub
 

@@ -1,26 +1,12 @@
 ''' <summary>The jobs of the tray scheduler, through its own frmProgress as the program starts it.</summary>
 Public Class SchedulerTests
 
-    Private Shared ReadOnly Property SettingsFile As String
-        Get
-            Return UserFolder & Environment.UserName & ".dat"
-        End Get
-    End Property
-
     Private Shared Function StartScheduler() As CBAuto.frmProgress
         CBAuto.My.Forms.frmProgress = Nothing
         Dim tray As CBAuto.frmProgress = CBAuto.My.Forms.frmProgress
         tray.Show()
         Return tray
     End Function
-
-    Private Shared Sub WaitFor(ByVal condition As Func(Of Boolean))
-        Dim limit As Date = Now.AddSeconds(20)
-        Do Until condition() OrElse Now > limit
-            Application.DoEvents()
-            Threading.Thread.Sleep(50)
-        Loop
-    End Sub
 
     <Fact>
     Public Sub StartShowsNextBackupAndRereadsTheSettingsFile()
@@ -39,6 +25,28 @@ Public Class SchedulerTests
                    tray = StartScheduler()
                    Assert.Equal("Next Backup - Tuesday at 01:30 PM", tray.niMain.Text)
                    Assert.Equal(10, ReadLines(SettingsFile).Length)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ScheduledBackupAtTheSetSecondIsRestoredByRestore()
+        Ui.Run(Sub()
+                   ClearUserFolder()
+                   Dim pictures As String = NewFolder("Pictures")
+                   File.WriteAllText(pictures & "a.txt", "scheduled picture")
+                   Dim drive As String = NewFolder("Drive")
+                   Dim due As Date = Now.AddSeconds(3)
+                   File.WriteAllLines(SettingsFile, {CInt(due.DayOfWeek).ToString(), Format(due, "HH:mm:ss"), drive, "False", "False", "False", "False", "True", "", "soon"})
+                   StartScheduler()
+
+                   WaitFor(Function() ReadLines(History).Length > 0)
+                   Assert.Equal("Successful Backup", ReadLines(History).Last())
+                   Assert.StartsWith("Last Backup: ", ReadLines(SettingsFile)(8))
+                   File.Delete(pictures & "a.txt")
+                   Dim restore As CinchBack.frmRestore = OpenInRestore(drive & Environment.UserName & "-Backup.cbac")
+                   Answer("OK")
+                   Click(restore, "Restore Selected")
+                   Assert.Equal("scheduled picture", File.ReadAllText(pictures & "a.txt"))
                End Sub)
     End Sub
 

@@ -134,4 +134,38 @@ Public Module Ui
         Application.DoEvents()
         Return main
     End Function
+
+    Public ReadOnly Property History As String
+        Get
+            Return UserFolder & Environment.UserName & "-History.dat"
+        End Get
+    End Property
+
+    Public ReadOnly Property SettingsFile As String
+        Get
+            Return UserFolder & Environment.UserName & ".dat"
+        End Get
+    End Property
+
+    ''' <summary>Lets the program run until condition holds, 20 seconds at most.</summary>
+    Public Sub WaitFor(ByVal condition As Func(Of Boolean))
+        Dim limit As Date = Now.AddSeconds(20)
+        Do Until condition() OrElse Now > limit
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Loop
+    End Sub
+
+    ''' <summary>Shows frmRestore and opens the archive through its file dialog.</summary>
+    Public Function OpenInRestore(ByVal file As String) As CinchBack.frmRestore
+        Dim restore As CinchBack.frmRestore = CinchBack.My.Forms.frmRestore
+        restore.Show()
+        WhenShown(Function(f) f.Modal AndAlso f.Text = restore.ofd1.Title,
+                  Sub(f)
+                      f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text = "").Text = file
+                      Click(f, "Open")
+                  End Sub)
+        Click(restore, "Open Backup")
+        Return restore
+    End Function
 End Module

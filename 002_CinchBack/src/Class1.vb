@@ -169,7 +169,7 @@ Public Class Class1
             ' WriteSettings writing exactly eight lines before LastBackup, so both methods must
             ' change together.
             My.Settings.LastBackup = objReader.ReadLine()
-            frmMain.lblLastBackup.Refresh()
+            frmMain.lblLastBackup.Text = My.Settings.LastBackup
             objReader.Close()
         End If
     End Sub
