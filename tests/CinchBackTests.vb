@@ -378,4 +378,22 @@ Public Class CinchBackTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub HelpHandsTheHelpFileAndTopicToTheHelpViewer()
+        Ui.Run(Sub()
+                   ' A stand-in for the system's help viewer, which records what it is handed.
+                   Dim viewer As String = NewFolder("tools") & "viewer"
+                   Dim handed As String = viewer & ".txt"
+                   File.WriteAllText(viewer, "#!/bin/sh" & vbLf & "echo ""$@"" >> " & handed & vbLf)
+                   Process.Start("chmod", "+x " & viewer).WaitForExit()
+                   Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", viewer)
+                   Dim history As frmHistory = CinchBack.My.Forms.frmHistory
+                   history.Show()
+
+                   GetType(Form).GetMethod("OnHelpButtonClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(history, {New ComponentModel.CancelEventArgs()})
+                   WaitFor(Function() ReadLines(handed).Length = 1)
+                   Assert.Equal("CinchBack.chm::/BackupHistory.htm", ReadLines(handed).Single())
+               End Sub)
+    End Sub
+
 End Class

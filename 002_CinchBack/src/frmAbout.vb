@@ -64,7 +64,7 @@ Public Class frmAbout
     End Sub
 
     Private Sub frmAbout_HelpButtonClicked(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
-        System.Windows.Forms.Help.ShowHelp(Me, "CinchBack.chm", HelpNavigator.Topic, "licensingcinchback.htm")
+        System.Windows.Forms.Help.ShowHelp(Me, "CinchBack.chm", "licensingcinchback.htm")
     End Sub
 
     Private Sub frmAbout_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load

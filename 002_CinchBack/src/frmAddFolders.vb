@@ -26,7 +26,7 @@ Public Class frmAddFolders
                     Exit For
                 End If
             Next
-            If Mid(sFolderName, 1) = "\" Then
+            If Mid(sFolderName, 1, 1) = "\" Then
                 MsgBox("Networked folders cannot be added to a CinchBack backup.  Only folders with drive letters can be included.", MsgBoxStyle.Information, vbNullString)
                 bOK = False
             End If
@@ -100,7 +100,7 @@ Public Class frmAddFolders
     End Sub
 
     Private Sub frmAddFolders_HelpButtonClicked(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
-        Help.ShowHelp(Me, "CinchBack.chm", HelpNavigator.Topic, "AddFolders.htm")
+        Help.ShowHelp(Me, "CinchBack.chm", "AddFolders.htm")
     End Sub
 
     Private Sub frmAddFolders_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

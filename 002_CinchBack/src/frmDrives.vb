@@ -94,7 +94,7 @@ Public Class frmDrives
         lvDrives.Focus()
     End Sub
     Private Sub frmDrives_HelpButtonClicked(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.HelpButtonClicked
-        Help.ShowHelp(Me, "CinchBack.chm", HelpNavigator.Topic, "driveselection.htm")
+        Help.ShowHelp(Me, "CinchBack.chm", "driveselection.htm")
     End Sub
 
     Private Sub frmDrives_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load

@@ -8,7 +8,7 @@ Public Class frmHistory
     End Sub
 
     Private Sub frmHistory_HelpButtonClicked(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.HelpButtonClicked
-        Help.ShowHelp(Me, "CinchBack.chm", HelpNavigator.Topic, "BackupHistory.htm")
+        Help.ShowHelp(Me, "CinchBack.chm", "BackupHistory.htm")
     End Sub
 
     Private Sub frmHistory_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -828,7 +828,7 @@ Partial Class frmMain
         '
         'HelpProvider1
         '
-        Me.HelpProvider1.HelpNamespace = "C:\Users\DevUser\Documents\Visual Studio 2008\Projects\CinchBack\CinchBack.chm"
+        Me.HelpProvider1.HelpNamespace = "CinchBack.chm"
         '
         'lblLastBackup
         '

@@ -292,7 +292,7 @@ Public Class frmRestore
     End Sub
 
     Private Sub frmRestore_HelpButtonClicked(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
-        Help.ShowHelp(Me, "CinchBack.chm", HelpNavigator.Topic, "RestoringaBackup.htm")
+        Help.ShowHelp(Me, "CinchBack.chm", "RestoringaBackup.htm")
     End Sub
 
     Private Sub frmRestore_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -126,7 +126,7 @@ Public Class frmSchedule
 
 	Private Sub frmSchedule_HelpButtonClicked(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
 
-		Help.ShowHelp(Me, "CinchBack.chm", HelpNavigator.Topic, "schedule.htm")
+		Help.ShowHelp(Me, "CinchBack.chm", "schedule.htm")
 
 	End Sub
 
