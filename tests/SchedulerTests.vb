@@ -50,4 +50,44 @@ Public Class SchedulerTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ExitFromTheTrayMenuAsksFirst()
+        Ui.Run(Sub()
+                   Dim tray As CBAuto.frmProgress = StartScheduler()
+                   Answer("Cancel")
+                   tray.ms1Exit.PerformClick()
+                   Assert.False(tray.IsDisposed)
+                   Answer("OK")
+                   tray.ms1Exit.PerformClick()
+                   Assert.True(tray.IsDisposed)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ScheduledBackupCanBeHiddenShownAgainAndCancelled()
+        Ui.Run(Sub()
+                   ClearUserFolder()
+                   ' Large enough for the copy to take several ticks of the test's timer.
+                   File.WriteAllBytes(NewFolder("Pictures") & "a.bmp", New Byte(16 * 1024 * 1024) {})
+                   Dim drive As String = NewFolder("Drive")
+                   Dim due As Date = Now.AddSeconds(2)
+                   File.WriteAllLines(SettingsFile, {CInt(due.DayOfWeek).ToString(), Format(due, "HH:mm:ss"), drive, "False", "False", "False", "False", "True", "", "soon"})
+                   Dim tray As CBAuto.frmProgress = StartScheduler()
+                   Dim hidden, shownAgain As Boolean
+                   WhenShown(Function(f) f Is tray AndAlso tray.lblMain.Text.StartsWith("Working on"),
+                             Sub(f)
+                                 Click(tray, "Hide Progress")
+                                 hidden = Not tray.Visible
+                                 GetType(NotifyIcon).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tray.niMain, {EventArgs.Empty})
+                                 shownAgain = tray.Visible
+                                 Click(tray, "Cancel Backup")
+                             End Sub)
+
+                   WaitFor(Function() ReadLines(History).Length > 0)
+                   Assert.True(hidden, "hidden")
+                   Assert.True(shownAgain, "shown again")
+                   Assert.Equal("User Cancelled Backup", ReadLines(History).Last())
+               End Sub)
+    End Sub
+
 End Class
