@@ -86,15 +86,15 @@ Namespace Zip
         Friend Overrides Sub ReadFiles(ByVal copier As Copier, ByVal recursive As Boolean, ByVal useFiles As Action(Of List(Of SourceFile)))
             Dim password As String = archive.DefaultDecryptionPassword
             Using zip As DotNetZip.ZipFile = DotNetZip.ZipFile.Read(zipFileName)
-                Dim found As Boolean = folderPath = ""
+                Dim prefix As String = EntryName("")
+                Dim found As Boolean = prefix = ""
                 Dim files As New List(Of SourceFile)
                 For Each entry As DotNetZip.ZipEntry In zip.Entries
                     Dim name As String = entry.FileName.TrimEnd("/"c)
-                    If String.Equals(name, folderPath, StringComparison.OrdinalIgnoreCase) Then found = True
-                    If Not name.StartsWith(EntryName(""), StringComparison.OrdinalIgnoreCase) Then Continue For
+                    If Not (name & "/").StartsWith(prefix, StringComparison.OrdinalIgnoreCase) Then Continue For
                     found = True
-                    If entry.IsDirectory Then Continue For
-                    Dim relativeName As String = name.Substring(EntryName("").Length)
+                    If entry.IsDirectory OrElse name.Length <= prefix.Length Then Continue For
+                    Dim relativeName As String = name.Substring(prefix.Length)
                     If Not recursive AndAlso relativeName.Contains("/") Then Continue For
                     Dim source As DotNetZip.ZipEntry = entry
                     files.Add(New SourceFile(relativeName, entry.UncompressedSize,
