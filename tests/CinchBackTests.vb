@@ -86,18 +86,10 @@ Public Class CinchBackTests
                    Dim drive As String = NewFolder("Drive")
                    Dim main As frmMain = StartMain()
                    Choose(main, main.chkPictures)
-                   Dim hidden, shownAgain As Boolean
+                   Dim seen As String = Nothing
 
-                   Dim result As String = BackupNow(main, drive,
-                       Sub(progress)
-                           Click(progress, "Hide Progress")
-                           hidden = Not progress.Visible
-                           GetType(NotifyIcon).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.niMain, {EventArgs.Empty})
-                           shownAgain = progress.Visible
-                           Click(progress, "Cancel Backup")
-                       End Sub)
-                   Assert.True(hidden, "hidden")
-                   Assert.True(shownAgain, "shown again")
+                   Dim result As String = BackupNow(main, drive, Sub(progress) seen = HideShowAgainAndCancel(progress, main.niMain))
+                   Assert.Equal("hidden, then shown", seen)
                    Assert.Equal("User Cancelled Backup", result)
                    Assert.Empty(Directory.GetFiles(drive))
                    Assert.Equal("User Cancelled Backup", ReadLines(History).Last())

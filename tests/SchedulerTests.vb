@@ -73,19 +73,12 @@ Public Class SchedulerTests
                    Dim due As Date = Now.AddSeconds(2)
                    File.WriteAllLines(SettingsFile, {CInt(due.DayOfWeek).ToString(), Format(due, "HH:mm:ss"), drive, "False", "False", "False", "False", "True", "", "soon"})
                    Dim tray As CBAuto.frmProgress = StartScheduler()
-                   Dim hidden, shownAgain As Boolean
+                   Dim seen As String = Nothing
                    WhenShown(Function(f) f Is tray AndAlso tray.lblMain.Text.StartsWith("Working on"),
-                             Sub(f)
-                                 Click(tray, "Hide Progress")
-                                 hidden = Not tray.Visible
-                                 GetType(NotifyIcon).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tray.niMain, {EventArgs.Empty})
-                                 shownAgain = tray.Visible
-                                 Click(tray, "Cancel Backup")
-                             End Sub)
+                             Sub(f) seen = HideShowAgainAndCancel(tray, tray.niMain))
 
                    WaitFor(Function() ReadLines(History).Length > 0)
-                   Assert.True(hidden, "hidden")
-                   Assert.True(shownAgain, "shown again")
+                   Assert.Equal("hidden, then shown", seen)
                    Assert.Equal("User Cancelled Backup", ReadLines(History).Last())
                End Sub)
     End Sub

@@ -168,4 +168,17 @@ Public Module Ui
         Click(restore, "Open Backup")
         Return restore
     End Function
+
+    ''' <summary>
+    ''' While a backup runs: Hide Progress, a double-click on the tray icon, then Cancel Backup. Tells
+    ''' whether the progress window was hidden and then shown again.
+    ''' </summary>
+    Public Function HideShowAgainAndCancel(ByVal progress As Form, ByVal tray As NotifyIcon) As String
+        Click(progress, "Hide Progress")
+        Dim seen As String = If(progress.Visible, "shown", "hidden")
+        GetType(NotifyIcon).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tray, {EventArgs.Empty})
+        seen &= If(progress.Visible, ", then shown", ", then hidden")
+        Click(progress, "Cancel Backup")
+        Return seen
+    End Function
 End Module
