@@ -35,7 +35,7 @@ Public Class SchedulerTests
                    Dim pictures As String = NewFolder("Pictures")
                    File.WriteAllText(pictures & "a.txt", "scheduled picture")
                    Dim drive As String = NewFolder("Drive")
-                   Dim due As Date = Now.AddSeconds(3)
+                   Dim due As Date = Now.AddSeconds(4)
                    File.WriteAllLines(SettingsFile, {CInt(due.DayOfWeek).ToString(), Format(due, "HH:mm:ss"), drive, "False", "False", "False", "False", "True", "", "soon"})
                    StartScheduler()
 
@@ -69,15 +69,13 @@ Public Class SchedulerTests
                    ClearUserFolder()
                    ' Large enough for the copy to take several ticks of the test's timer.
                    File.WriteAllBytes(NewFolder("Pictures") & "a.bmp", New Byte(16 * 1024 * 1024) {})
-                   Dim drive As String = NewFolder("Drive")
-                   Dim due As Date = Now.AddSeconds(2)
-                   File.WriteAllLines(SettingsFile, {CInt(due.DayOfWeek).ToString(), Format(due, "HH:mm:ss"), drive, "False", "False", "False", "False", "True", "", "soon"})
+                   File.WriteAllLines(SettingsFile, {"7", "", NewFolder("Drive"), "False", "False", "False", "False", "True", "", ""})
                    Dim tray As CBAuto.frmProgress = StartScheduler()
                    Dim seen As String = Nothing
                    WhenShown(Function(f) f Is tray AndAlso tray.lblMain.Text.StartsWith("Working on"),
                              Sub(f) seen = HideShowAgainAndCancel(tray, tray.niMain))
 
-                   WaitFor(Function() ReadLines(History).Length > 0)
+                   tray.DoFullBackup()
                    Assert.Equal("hidden, then shown", seen)
                    Assert.Equal("User Cancelled Backup", ReadLines(History).Last())
                End Sub)

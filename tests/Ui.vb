@@ -152,7 +152,7 @@ Public Module Ui
         Dim limit As Date = Now.AddSeconds(20)
         Do Until condition() OrElse Now > limit
             Application.DoEvents()
-            Threading.Thread.Sleep(50)
+            Threading.Thread.Sleep(10)
         Loop
     End Sub
 
