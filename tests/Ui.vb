@@ -39,9 +39,7 @@ Public Module Ui
                          ' Each test leaves no window behind. Mono's NotifyIcon does not join the
                          ' form's components, so the tray icons are disposed here: Mono fails on an
                          ' icon with a balloon that is only finalized when the process ends.
-                         Dim forms(Application.OpenForms.Count - 1) As Form
-                         CType(Application.OpenForms, ICollection).CopyTo(forms, 0)
-                         For Each f As Form In forms
+                         For Each f As Form In OpenForms()
                              If TypeOf f Is CinchBack.frmMain Then DirectCast(f, CinchBack.frmMain).niMain.Dispose()
                              If TypeOf f Is CBAuto.frmProgress Then DirectCast(f, CBAuto.frmProgress).niMain.Dispose()
                              f.Dispose()
@@ -53,6 +51,12 @@ Public Module Ui
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
+    Private Function OpenForms() As Form()
+        Dim forms(Application.OpenForms.Count - 1) As Form
+        CType(Application.OpenForms, ICollection).CopyTo(forms, 0)
+        Return forms
+    End Function
+
     ''' <summary>
     ''' Once a visible form that accepts takes is open, hands the newest such form to act. It acts
     ''' only on a form seen on two ticks in a row, so never while the form is still being made.
@@ -61,9 +65,7 @@ Public Module Ui
         Dim t As New Timer With {.Interval = 20}
         Dim candidate As Form = Nothing
         AddHandler t.Tick, Sub()
-                               Dim forms(Application.OpenForms.Count - 1) As Form
-                               CType(Application.OpenForms, ICollection).CopyTo(forms, 0)
-                               Dim found As Form = Array.FindLast(forms, Function(f) f.Visible AndAlso accepts(f))
+                               Dim found As Form = Array.FindLast(OpenForms(), Function(f) f.Visible AndAlso accepts(f))
                                If found Is Nothing OrElse found IsNot candidate Then
                                    candidate = found
                                    Return
