@@ -54,6 +54,10 @@ Public Class CinchBackTests
                    Dim pictures As String = NewFolder("Pictures")
                    Directory.CreateDirectory(pictures & "sub")
                    File.WriteAllText(pictures & "sub/b.txt", "nested picture")
+                   ' Random bytes do not compress, as a photo does not.
+                   Dim photo(100 * 1024) As Byte
+                   Call New Random().NextBytes(photo)
+                   File.WriteAllBytes(pictures & "photo.jpg", photo)
                    Dim own As String = NewFolder("Projects")
                    File.WriteAllText(own & "p.txt", "project")
                    File.WriteAllLines(UserFolder & Environment.UserName & "-Folders.dat", {own})
@@ -65,6 +69,7 @@ Public Class CinchBackTests
                    Using zip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(Archive(drive))
                        Assert.Contains("CINCHBACKINTERNAL/CinchBack-Folders.dat", zip.EntryFileNames)
                        Assert.Contains(Mid(pictures, 4) & "sub/b.txt", zip.EntryFileNames)
+                       Assert.Contains(Mid(pictures, 4) & "photo.jpg", zip.EntryFileNames)
                        Assert.Contains(Mid(own, 4) & "p.txt", zip.EntryFileNames)
                        For Each entry As Ionic.Zip.ZipEntry In zip.Entries
                            If Not entry.IsDirectory Then Assert.Equal(Ionic.Zip.EncryptionAlgorithm.WinZipAes256, entry.Encryption)
@@ -103,6 +108,9 @@ Public Class CinchBackTests
                    Dim pictures As String = NewFolder("Pictures")
                    Directory.CreateDirectory(pictures & "sub")
                    File.WriteAllText(pictures & "sub/b.txt", "nested picture")
+                   Dim photo(100 * 1024) As Byte
+                   Call New Random().NextBytes(photo)
+                   File.WriteAllBytes(pictures & "photo.jpg", photo)
                    Dim contacts As String = NewFolder("Contacts")
                    File.WriteAllText(contacts & "c.txt", "contact")
                    Dim drive As String = NewFolder("Drive")
@@ -125,6 +133,7 @@ Public Class CinchBackTests
                    restore.Dispose()
 
                    Assert.Equal("nested picture", File.ReadAllText(pictures & "sub/b.txt"))
+                   Assert.Equal(photo, File.ReadAllBytes(pictures & "photo.jpg"))
                    Assert.False(File.Exists(contacts & "c.txt"))
                End Sub)
     End Sub

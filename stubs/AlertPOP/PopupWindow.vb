@@ -1,6 +1,7 @@
 ' Stand-in for the outside CDI.AlertPOP popup component, which no registry serves. It holds only
 ' the members that CinchBack and CBAuto use: Show opens a small notice near the lower right of the
-' screen without blocking, and closes it after WaitTime seconds.
+' screen without blocking, and closes it after WaitTime seconds. It disposes of the notice's window,
+' which (unlike Close under Mono) also takes it away while a modal dialog of the program is open.
 Public Class PopupWindow
     Inherits System.ComponentModel.Component
 
@@ -49,7 +50,7 @@ Public Class PopupWindow
         title.Padding = New Padding(22, 0, 0, 0)
         If CloseButton Then
             Dim cmdClose As New Button With {.Text = "X", .Dock = DockStyle.Right, .Width = 24, .FlatStyle = FlatStyle.Flat}
-            AddHandler cmdClose.Click, Sub() frm.Close()
+            AddHandler cmdClose.Click, Sub() frm.Dispose()
             title.Controls.Add(cmdClose)
         End If
 
@@ -59,7 +60,7 @@ Public Class PopupWindow
             Dim closeTimer As New Timer With {.Interval = WaitTime * 1000}
             AddHandler closeTimer.Tick, Sub()
                                             closeTimer.Dispose()
-                                            frm.Close()
+                                            frm.Dispose()
                                         End Sub
             closeTimer.Start()
         End If

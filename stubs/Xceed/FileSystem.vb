@@ -83,6 +83,9 @@ Namespace FileSystem
         Private ReadOnly events As Zip.ZipEvents
         Private ReadOnly sender As Object
         Private done As Long
+        ' The file being copied, and how many of its bytes done counts.
+        Private current As SourceFile
+        Private currentDone As Long
         Friend Total As Long
         ''' <summary>What a handler threw, so that it reaches the caller as the InnerException.</summary>
         Friend HandlerException As Exception
@@ -102,12 +105,17 @@ Namespace FileSystem
             End Try
         End Sub
 
-        Friend Sub Copy(ByVal source As Stream, ByVal target As Stream)
+        Friend Sub Copy(ByVal file As SourceFile, ByVal source As Stream, ByVal target As Stream)
+            ' A zip library may write a file again (stored where deflating did not shrink it): its
+            ' bytes are counted once.
+            If file Is current Then done -= currentDone Else current = file
+            currentDone = 0
             Dim buffer(65535) As Byte
             Dim count As Integer = source.Read(buffer, 0, buffer.Length)
             Do While count > 0
                 target.Write(buffer, 0, count)
                 done += count
+                currentDone += count
                 Raise(Sub(z) z.OnByteProgression(sender, New ByteProgressionEventArgs(New ByteProgressionInfo(done, Total))))
                 count = source.Read(buffer, 0, buffer.Length)
             Loop
@@ -200,7 +208,7 @@ Namespace FileSystem
                 If File.Exists(target) AndAlso Not replaceExistingFiles Then Continue For
                 Directory.CreateDirectory(Path.GetDirectoryName(target))
                 Using source As Stream = f.Open(), output As Stream = File.Create(target)
-                    copier.Copy(source, output)
+                    copier.Copy(f, source, output)
                 End Using
             Next
         End Sub

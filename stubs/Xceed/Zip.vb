@@ -118,7 +118,7 @@ Namespace Zip
                     Dim entry As DotNetZip.ZipEntry = zip.AddEntry(name,
                         Sub(entryName As String, output As Stream)
                             Using input As Stream = source.Open()
-                                copier.Copy(input, output)
+                                copier.Copy(source, input, output)
                             End Using
                         End Sub)
                     If Not String.IsNullOrEmpty(archive.DefaultEncryptionPassword) Then
