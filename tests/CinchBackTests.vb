@@ -41,7 +41,7 @@ Public Class CinchBackTests
                       drives.lvDrives.Items.Add(drive & "   ").Selected = True
                       Click(drives, "Select")
                   End Sub)
-        If duringBackup IsNot Nothing Then WhenShown(Function(f) TypeOf f Is frmProgress AndAlso DirectCast(f, frmProgress).lblMain.Text.StartsWith("Working on"), duringBackup)
+        If duringBackup IsNot Nothing Then WhenShown(Function(f) TypeOf f Is frmProgress AndAlso DirectCast(f, frmProgress).pbMain.Value > 0, duringBackup)
         Answer("Close", Sub(f) result = DirectCast(f, frmComplete).lblResult.Text)
         main.cmdBackup.PerformClick()
         Return result
@@ -86,9 +86,14 @@ Public Class CinchBackTests
     Public Sub CancelDeletesThePartialArchiveAndHideSendsProgressToTheTray()
         Ui.Run(Sub()
                    ClearUserFolder()
-                   ' Large enough for the copy to take several ticks of the test's timer.
-                   File.WriteAllBytes(NewFolder("Pictures") & "a.bmp", New Byte(16 * 1024 * 1024) {})
+                   NewFolder("Pictures")
+                   ' Large enough for the copy to take several ticks of the test's timer; cancelled
+                   ' while the user's own folders are copied.
+                   Dim own As String = NewFolder("Projects")
+                   File.WriteAllBytes(own & "a.bmp", New Byte(16 * 1024 * 1024) {})
+                   File.WriteAllLines(UserFolder & Environment.UserName & "-Folders.dat", {own})
                    Dim drive As String = NewFolder("Drive")
+                   File.WriteAllText(Archive(drive), "the last backup")
                    Dim main As frmMain = StartMain()
                    Choose(main, main.chkPictures)
                    Dim seen As String = Nothing
@@ -96,8 +101,11 @@ Public Class CinchBackTests
                    Dim result As String = BackupNow(main, drive, Sub(progress) seen = HideShowAgainAndCancel(progress, main.niMain))
                    Assert.Equal("hidden, then shown", seen)
                    Assert.Equal("User Cancelled Backup", result)
-                   Assert.Empty(Directory.GetFiles(drive))
+                   Assert.Equal({Archive(drive)}, Directory.GetFiles(drive))
+                   Assert.Equal("the last backup", File.ReadAllText(Archive(drive)))
                    Assert.Equal("User Cancelled Backup", ReadLines(History).Last())
+                   ' The cancelled run let go of its files, so the next backup goes through.
+                   Assert.Equal("Successful Backup", BackupNow(main, drive))
                End Sub)
     End Sub
 
@@ -176,7 +184,13 @@ Public Class CinchBackTests
                    Dim restore As frmRestore = OpenInRestore(file)
                    Assert.Equal("Restore Error", caption)
                    Assert.Empty(restore.lvFolders.Items)
-                   restore.Dispose()
+                   ' Close asks first: Cancel keeps the window, OK closes it.
+                   Answer("Cancel")
+                   Click(restore, "Close")
+                   Assert.False(restore.IsDisposed)
+                   Answer("OK")
+                   Click(restore, "Close")
+                   Assert.True(restore.IsDisposed)
                End Sub)
     End Sub
 
@@ -215,6 +229,10 @@ Public Class CinchBackTests
                    Click(main, "Scan for Items")
                    Assert.Equal("2 Files - 2.00 KB", main.lblPictures.Text)
                    Assert.Equal("3 Files - 3.00 KB (1 User Defined Folder)", main.sslabel2.Text)
+                   ' A folder that is gone, as on a drive that was taken away, holds nothing.
+                   File.AppendAllLines(UserFolder & Environment.UserName & "-Folders.dat", {own & "gone/"})
+                   Click(main, "Scan for Items")
+                   Assert.Equal("3 Files - 3.00 KB (2 User Defined Folders)", main.sslabel2.Text)
                End Sub)
     End Sub
 
@@ -241,7 +259,10 @@ Public Class CinchBackTests
                                  schedule.cbDay.SelectedItem = "Every Tuesday"
                                  schedule.cbTime.SelectedItem = "01:30 PM"
                                  schedule.lvDrives.Items.Clear()
-                                 schedule.lvDrives.Items.Add(drive & "   ").Selected = True
+                                 schedule.lvDrives.Items.Add(drive & "   ")
+                                 ' With no drive chosen, Select does nothing.
+                                 Click(schedule, "Set Scheduled Backup")
+                                 schedule.lvDrives.Items(0).Selected = True
                                  Answer("OK")
                                  Click(schedule, "Set Scheduled Backup")
                              End Sub)
@@ -376,6 +397,13 @@ Public Class CinchBackTests
                    main = StartMain()
                    Assert.Equal(lastBackup, main.lblLastBackup.Text)
                    Assert.Contains(Application.OpenForms.Cast(Of Form)(), Function(f) f.Controls.OfType(Of Label)().Any(Function(l) l.Text.StartsWith("You have not performed a backup using CinchBack in more than 10 days.")))
+
+                   ' Settings that cannot be written are reported.
+                   Directory.Delete(UserFolder, True)
+                   Dim caption As String = Nothing
+                   Answer("OK", Sub(f) caption = f.Text)
+                   main.Close()
+                   Assert.Equal("Error", caption)
                End Sub)
     End Sub
 

@@ -41,15 +41,16 @@ Public Class Class1
         Public Sub Search(Optional ByVal BaseDirectory As IO.DirectoryInfo = Nothing, Optional ByVal FileMask As String = Nothing, Optional ByVal DirectoryMask As String = Nothing)
             If Not IsNothing(BaseDirectory) Then InitialDirectory = BaseDirectory
 
-            ' Omitted masks fall back to the defaults, not to the values given to the constructor.
+            ' Omitted masks keep the values given to the constructor, or else fall back to the
+            ' defaults.
             If IsNothing(FileMask) Then
-                Me.FileMask = DefaultFileMask
+                If IsNothing(Me.FileMask) Then Me.FileMask = DefaultFileMask
             Else
                 Me.FileMask = FileMask
             End If
 
             If IsNothing(DirectoryMask) Then
-                Me.DirectoryMask = DefaultDirectoryMask
+                If IsNothing(Me.DirectoryMask) Then Me.DirectoryMask = DefaultDirectoryMask
             Else
                 Me.DirectoryMask = DirectoryMask
             End If
@@ -62,6 +63,8 @@ Public Class Class1
         Private Sub DoSearch(ByVal BaseDirectory As IO.DirectoryInfo)
             Dim Dirs() As IO.DirectoryInfo
 
+            ' A folder that is gone, such as one on a drive that was taken away, holds nothing.
+            If Not BaseDirectory.Exists Then Exit Sub
             ' We write this inside a try statement in case the app
             ' doesn't have access to recurse into the base directory...
             Try
@@ -73,8 +76,7 @@ Public Class Class1
             End Try
 
             ' Each recursive call has its own Try. A denied folder skips only its own subtree,
-            ' while its siblings are still searched. Exceptions other than
-            ' UnauthorizedAccessException propagate to the caller.
+            ' while its siblings are still searched. Other exceptions propagate to the caller.
             Try
                 ' Get all the directories for the BaseDirectory.
                 Dirs = BaseDirectory.GetDirectories(Me.DirectoryMask)
@@ -128,8 +130,7 @@ Public Class Class1
             Else
             End If
 
-            ' Any failure from here on is swallowed by the outer Catch without a message, which
-            ' can leave a partly written file.
+            ' Any failure from here on is reported by the outer Catch.
             Dim objWriter2 As New StreamWriter(strCurrentPath & Environment.UserName & ".dat")
             ' The line order here is the file format that ReadLastBackup depends on: LastBackup
             ' must stay the ninth line.
@@ -145,6 +146,7 @@ Public Class Class1
             objWriter2.WriteLine(My.Settings.BackupTime)
             objWriter2.Close()
         Catch
+            MsgBox("An error was encountered trying to save the settings file for CinchBack.  Ensure you are logged in with the proper permissions in Windows while running the program." & vbCrLf & vbCrLf & "Scheduled backups and other options in CinchBack will not work properly without settings being saved.", MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
 

@@ -74,6 +74,7 @@ Public Class frmDrives
         Next
         'Always Select the First Item in the Listview
         If lvDrives.Items.Count > 0 Then
+            cmdSelect.Enabled = True
             ' Item 0 is selected only when no removable drive was already preselected, so the list
             ' keeps a single selection.
             If UserRemMsg = False And WithShortCut = False Then lvDrives.Items(0).Selected() = True

@@ -33,7 +33,8 @@ Public Class frmHistory
         lvHistory.Items.Clear()
 
         If File.Exists(strPath & Environment.UserName & "-History.dat") = True Then
-            Dim srHistory As New StreamReader(strPath & Environment.UserName & "-History.dat")
+            ' Shared for writing, since a backup may still be writing the file when it changes.
+            Dim srHistory As New StreamReader(New FileStream(strPath & Environment.UserName & "-History.dat", FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
             Do While srHistory.Peek <> -1
                 ' Each record is three lines: an index into ImageList1 for the row icon, the text
                 ' for the Date column, then the Event text. CInt throws if the first line is not a

@@ -264,9 +264,7 @@ Public Class frmMain
             Dim dir As New DirectoryInfo(sConstFoldContacts)
             fs = New Class1.FileSearch(dir, "*", "*")
             fs.Search(Nothing, Nothing, Nothing)
-            ' With an all-# pattern, a file count of zero formats as an empty string rather than
-            ' "0".
-            lblContacts.Text = Format(fs.Files.Count, "#,###,###,###,###,###,###") & " Files - " & strSize
+            lblContacts.Text = Format(fs.Files.Count, "#,###,###,###,###,###,##0") & " Files - " & strSize
             FullFileCount = FullFileCount + fs.Files.Count
         End If
         Application.DoEvents()
@@ -289,7 +287,7 @@ Public Class frmMain
             Dim dir As New DirectoryInfo(sConstFoldDocuments)
             fs = New Class1.FileSearch(dir, "*", "*")
             fs.Search(Nothing, Nothing, Nothing)
-            lblDocuments.Text = Format(fs.Files.Count, "#,###,###,###,###,###,###") & " Files - " & strSize
+            lblDocuments.Text = Format(fs.Files.Count, "#,###,###,###,###,###,##0") & " Files - " & strSize
             FullFileCount = FullFileCount + fs.Files.Count
         End If
         Application.DoEvents()
@@ -310,7 +308,7 @@ Public Class frmMain
             Dim dir As New DirectoryInfo(sConstFoldFavorites)
             fs = New Class1.FileSearch(dir, "*", "*")
             fs.Search(Nothing, Nothing, Nothing)
-            lblFavorites.Text = Format(fs.Files.Count, "#,###,###,###,###,###,###") & " Files - " & strSize
+            lblFavorites.Text = Format(fs.Files.Count, "#,###,###,###,###,###,##0") & " Files - " & strSize
             FullFileCount = FullFileCount + fs.Files.Count
 
         End If
@@ -332,7 +330,7 @@ Public Class frmMain
             Dim dir As New DirectoryInfo(sConstFoldMusic)
             fs = New Class1.FileSearch(dir, "*", "*")
             fs.Search(Nothing, Nothing, Nothing)
-            lblMusic.Text = Format(fs.Files.Count, "#,###,###,###,###,###,###") & " Files - " & strSize
+            lblMusic.Text = Format(fs.Files.Count, "#,###,###,###,###,###,##0") & " Files - " & strSize
             FullFileCount = FullFileCount + fs.Files.Count
 
         End If
@@ -353,7 +351,7 @@ Public Class frmMain
             Dim dir As New DirectoryInfo(sConstFoldPictures)
             fs = New Class1.FileSearch(dir, "*", "*")
             fs.Search(Nothing, Nothing, Nothing)
-            lblPictures.Text = Format(fs.Files.Count, "#,###,###,###,###,###,###") & " Files - " & strSize
+            lblPictures.Text = Format(fs.Files.Count, "#,###,###,###,###,###,##0") & " Files - " & strSize
             FullFileCount = FullFileCount + fs.Files.Count
 
         End If
@@ -404,7 +402,7 @@ Public Class frmMain
             strSize = Fix(FullSize) & " Bytes"
         End If
 
-        sslabel2.Text = Format(FullFileCount, "#,###,###,###,###,###,###") & " Files - " & strSize
+        sslabel2.Text = Format(FullFileCount, "#,###,###,###,###,###,##0") & " Files - " & strSize
         ' The suffix reports how many user-defined folders were read, using the singular form for
         ' exactly one.
         If lines > 0 Then
@@ -420,7 +418,8 @@ Public Class frmMain
 
     ''' <summary>
     ''' Writes every checked item, then each user folder, then an internal manifest into
-    ''' &lt;drive&gt;&lt;user&gt;-Backup.cbac. On cancel or error, the partial archive is deleted.
+    ''' &lt;drive&gt;&lt;user&gt;-Backup.cbac. On cancel or error, the partial archive is deleted and
+    ''' the last backup stays.
     ''' </summary>
     Public Sub DoFullBackup()
         Dim CurrCount As Integer
@@ -451,13 +450,14 @@ Public Class frmMain
         popW1.MsgImageIndex = 0
         popW1.Message = "Backup Operation Started by User"
         popW1.Show()
-        'Create new zip object to hold disk file
-
-        Dim backupFile As New DiskFile(Trim(strDrive) & Environment.UserName & "-Backup.cbac")
+        'Create new zip object to hold disk file. It is written under a working name and takes the
+        'place of the last backup only once it is complete.
+        Dim sBackupName As String = Trim(strDrive) & Environment.UserName & "-Backup.cbac"
+        Dim backupFile As New DiskFile(sBackupName & ".tmp")
 
         'Create new zip file on disk (overwite if existing)
         If backupFile.Exists Then
-            'Delete the backup file to avoid overwritting problems
+            'Delete the working file of an earlier run to avoid overwritting problems
             backupFile.Delete()
         End If
 
@@ -465,10 +465,12 @@ Public Class frmMain
         z_main = New ZipArchive(backupFile)
         ' These defaults apply to every file added through z_main. Restore must open the archive
         ' with the same password and method.
-        z_main.DefaultEncryptionPassword = "YOUR-BACKUP-ARCHIVE-PASSWORD"
+        z_main.DefaultEncryptionPassword = My.Settings.ArchivePassword
         z_main.DefaultEncryptionMethod = EncryptionMethod.WinZipAes
         z_main.DefaultEncryptionStrength = 256
 
+        Dim swFile As StreamWriter = Nothing
+        Dim srFile As StreamReader = Nothing
         Try
 
 
@@ -569,9 +571,8 @@ Public Class frmMain
             End If
             ' Opening the writer recreates the manifest, so it only lists the folders from this
             ' run.
-            Dim swFile As New StreamWriter(strmainFold & "\CINCHBACKINTERNAL\CinchBack-Folders.dat")
+            swFile = New StreamWriter(strmainFold & "\CINCHBACKINTERNAL\CinchBack-Folders.dat")
             If File.Exists(strmainFold & Environment.UserName & "-Folders.dat") Then
-                Dim srFile As StreamReader
                 srFile = New StreamReader(strmainFold & Environment.UserName & "-Folders.dat")
                 Do While srFile.Peek <> -1
                     sDirLabel = srFile.ReadLine
@@ -643,6 +644,8 @@ Public Class frmMain
             mFolder.CopyFilesTo(zEvents, z_main, backupMFolder, True, True)
 
             Application.DoEvents()
+            File.Delete(sBackupName)
+            File.Move(sBackupName & ".tmp", sBackupName)
 
             ' The label is bound to My.Settings.LastBackup with OnPropertyChanged, so setting the
             ' text also stores it. Load relies on the 13-character "Last Backup: " prefix.
@@ -655,7 +658,9 @@ Public Class frmMain
             cls.WriteSettings()
 
         Catch ex As Exception
-            'An error occured during backup.
+            'An error occured during backup, maybe while the manifest and the folder list were open.
+            If swFile IsNot Nothing Then swFile.Close()
+            If srFile IsNot Nothing Then srFile.Close()
             If TypeOf ex.InnerException Is CustomAbortException Then
                 popW1.MsgImageIndex = 2
                 popW1.Message = "User Cancelled Backup"
@@ -667,6 +672,7 @@ Public Class frmMain
                 popW1.MsgImageIndex = 1
                 popW1.Message = "Backup Error - Check Backup Drive"
                 popW1.Show()
+                cls.WriteEvent("Backup Error - Check Backup Drive", 1)
                 EventResult = "Backup Error - Check Backup Drive"
                 CurrCount = 2
             End If
@@ -677,8 +683,8 @@ Public Class frmMain
         frmProgress.Close()
         Me.Show()
 
-        ' Any result other than success removes the archive, so no incomplete backup is left on
-        ' the drive.
+        ' Any result other than success removes the working file, so no incomplete backup is left on
+        ' the drive and the last backup stays.
         If CurrCount = 1 Then
             'Good result, show good results screen and filename
             frmComplete.picGood.Visible = True
@@ -686,13 +692,13 @@ Public Class frmMain
             frmComplete.lblName.Text = Environment.UserName & "-Backup.cbac"
             frmComplete.lblDrive.Text = Trim(strDrive)
         Else
-            'Bad result means error during backup. Remove existing backup file if applicable
+            'Bad result means error during backup. Remove the working file if applicable
             frmComplete.picBad.Visible = True
             frmComplete.picGood.Visible = False
             frmComplete.lblName.Text = "N/A"
             frmComplete.lblDrive.Text = "N/A"
             If backupFile.Exists Then
-                'Delete the backup file to avoid overwritting problems
+                'Delete the incomplete backup file
                 backupFile.Delete()
             End If
         End If
@@ -911,10 +917,11 @@ Public Class frmMain
         Dim cls As Class1
         Dim UserName As String
         Dim strLastBkup As String
-        'Do a second check to see if running multiple instances
-        If Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName).Length > 1 Then
+        'Do a second check to see if running multiple instances in this user's session
+        If Array.FindAll(Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName), Function(p) p.SessionId = Process.GetCurrentProcess.SessionId).Length > 1 Then
             'There is an instance of this program already running
             Application.Exit()
+            Exit Sub
         End If
         cls = New Class1
         strLastBkup = ""

@@ -100,7 +100,7 @@ Public Class frmRestore
                         'e.g., will extract only the sSource folder from the myZip file
                         Dim zFolder As ZippedFolder = New ZippedFolder(zipDiskFile, sSource)
                         Dim zFile = CType(zFolder.RootFolder, Xceed.Zip.ZipArchive)
-                        zFile.DefaultDecryptionPassword = "YOUR-BACKUP-ARCHIVE-PASSWORD"
+                        zFile.DefaultDecryptionPassword = My.Settings.ArchivePassword
                         ' will extract all files on the archive
                         zFolder.CopyFilesTo(zEvents, Nothing, destFolder, True, True)
 
@@ -176,7 +176,7 @@ Public Class frmRestore
 
             zipBackup = New Xceed.Zip.ZipArchive(New DiskFile(ofd1.FileName))
             tempFolder = New DiskFolder(sTempDBPath)
-            zipBackup.DefaultDecryptionPassword = "YOUR-BACKUP-ARCHIVE-PASSWORD"
+            zipBackup.DefaultDecryptionPassword = My.Settings.ArchivePassword
             zipBackup.CopyFilesTo(zEvents, Nothing, tempFolder, True, True, "CinchBack-Folders.dat")
 
         Catch ex As Exception
@@ -270,7 +270,8 @@ Public Class frmRestore
 
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         Me.Close()
-        Me.Dispose()
+        ' A close that the user cancelled in FormClosing leaves the window open.
+        If Not Me.Visible Then Me.Dispose()
 
     End Sub
 
@@ -302,7 +303,8 @@ Public Class frmRestore
     End Sub
 
     Private Sub zEvents_ItemException(ByVal sender As Object, ByVal e As Xceed.FileSystem.ItemExceptionEventArgs) Handles zEvents.ItemException
-        e.Action = Xceed.FileSystem.ItemExceptionAction.Ignore
+        ' A file that cannot be restored stops the restore, which then reports the error.
+        e.Action = Xceed.FileSystem.ItemExceptionAction.Abort
         System.Windows.Forms.Application.DoEvents()
     End Sub
 

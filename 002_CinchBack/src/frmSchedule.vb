@@ -60,8 +60,7 @@ Public Class frmSchedule
 
 			End Select
 
-			' CD/DVD drives and drives that are not ready are never listed, so the saved index
-			' counts only these rows.
+			' CD/DVD drives and drives that are not ready are never listed.
 			If dob.IsReady And dob.DriveType <> System.IO.DriveType.CDRom Then
 				' The padded name is trimmed wherever it is read back.
 				newDriveItem = Me.lvDrives.Items.Add(dob.Name & "   ", imgIndex)
@@ -93,12 +92,12 @@ Public Class frmSchedule
 		Next
 
 		If lvDrives.Items.Count > 0 Then
+			cmdSelect.Enabled = True
 
 			Try
-				' BackupDriveIndex is a position in this list, not a drive letter, so it can pick
-				' a different drive when drives are added or removed. An index past the end
-				' throws, the throw is swallowed, and the earlier selection stays.
-				lvDrives.Items(My.Settings.BackupDriveIndex).Selected = True
+				' The saved drive is found by its name, padded as the rows are. A drive that is
+				' not listed finds nothing, the throw is swallowed, and the earlier selection stays.
+				lvDrives.FindItemWithText(My.Settings.BackupDrive & "   ", False, 0).Selected = True
 				empty = True
 			Catch ex As Exception
 			End Try
@@ -195,6 +194,8 @@ Public Class frmSchedule
 	Private Sub cmdSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSelect.Click
 
 		Dim post As New Class1
+		' With no drive selected, Select does nothing and the form stays open.
+		If lvDrives.SelectedItems.Count = 0 Then Exit Sub
 		My.Settings.BackupDay = cbDay.SelectedItem
 		My.Settings.BackupDrive = Trim(lvDrives.SelectedItems(0).Text)
 		My.Settings.BackupTime = CStr(cbTime.SelectedItem)

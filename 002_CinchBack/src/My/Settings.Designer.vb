@@ -231,6 +231,15 @@ Namespace My
                 Me("DoPictures") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("YOUR-BACKUP-ARCHIVE-PASSWORD")>  _
+        Public ReadOnly Property ArchivePassword() As String
+            Get
+                Return CType(Me("ArchivePassword"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
