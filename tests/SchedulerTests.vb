@@ -16,10 +16,14 @@ Public Class SchedulerTests
                    Assert.Equal("CinchBack Scheduler", tray.niMain.Text)
                    Assert.Equal("7", ReadLines(SettingsFile)(0))
 
-                   ' The watcher tells a change by the file time, to the second.
+                   ' The watcher tells a change by the file time, to the second. The file is read
+                   ' while still being written, then once it is whole.
                    Threading.Thread.Sleep(1100)
+                   File.WriteAllLines(SettingsFile, {"2", "13:30:00", "/backup/", "Fa"})
+                   Dim whole As Date = Now.AddSeconds(1.5)
+                   WaitFor(Function() Now > whole)
                    File.WriteAllLines(SettingsFile, {"2", "13:30:00", "/backup/", "False", "True", "False", "False", "False", "", "01:30 PM"})
-                   WaitFor(Function() tray.niMain.Text <> "CinchBack Scheduler")
+                   WaitFor(Function() tray.niMain.Text.EndsWith("01:30 PM"))
                    Assert.Equal("Next Backup - Tuesday at 01:30 PM", tray.niMain.Text)
 
                    tray = StartScheduler()
@@ -38,6 +42,8 @@ Public Class SchedulerTests
                    Dim due As Date = Now.AddSeconds(4)
                    File.WriteAllLines(SettingsFile, {CInt(due.DayOfWeek).ToString(), Format(due, "HH:mm:ss"), drive, "False", "False", "False", "False", "True", "", "soon"})
                    StartScheduler()
+                   ' Busy over the set second: the late tick still starts the backup.
+                   Threading.Thread.Sleep(due.AddSeconds(1.5) - Now)
 
                    WaitFor(Function() ReadLines(History).Length > 0)
                    Assert.Equal("Successful Backup", ReadLines(History).Last())
@@ -69,7 +75,9 @@ Public Class SchedulerTests
                    ClearUserFolder()
                    ' Large enough for the copy to take several ticks of the test's timer.
                    File.WriteAllBytes(NewFolder("Pictures") & "a.bmp", New Byte(16 * 1024 * 1024) {})
-                   File.WriteAllLines(SettingsFile, {"7", "", NewFolder("Drive"), "False", "False", "False", "False", "True", "", ""})
+                   Dim drive As String = NewFolder("Drive")
+                   File.WriteAllText(drive & Environment.UserName & "-Backup.cbac", "the last backup")
+                   File.WriteAllLines(SettingsFile, {"7", "", drive, "False", "False", "False", "False", "True", "", ""})
                    Dim tray As CBAuto.frmProgress = StartScheduler()
                    Dim seen As String = Nothing
                    WhenShown(Function(f) f Is tray AndAlso tray.lblMain.Text.StartsWith("Working on"),
@@ -78,6 +86,18 @@ Public Class SchedulerTests
                    tray.DoFullBackup()
                    Assert.Equal("hidden, then shown", seen)
                    Assert.Equal("User Cancelled Backup", ReadLines(History).Last())
+
+                   ' The next run can be hidden and cancelled as well.
+                   tray.Show()
+                   WhenShown(Function(f) f Is tray AndAlso tray.lblMain.Text.StartsWith("Working on"),
+                             Sub(f)
+                                 seen = If(tray.cmdHide.Enabled, "can hide", "cannot hide")
+                                 Click(tray, "Cancel Backup")
+                             End Sub)
+                   tray.DoFullBackup()
+                   Assert.Equal("can hide", seen)
+                   Assert.Equal(2, ReadLines(History).Count(Function(l) l = "User Cancelled Backup"))
+                   Assert.Equal({"the last backup"}, Directory.GetFiles(drive).Select(AddressOf File.ReadAllText))
                End Sub)
     End Sub
 

@@ -20,6 +20,10 @@ Public Class frmProgress
     Private BackupTime As String = ""
     Private LastBackup As String = ""
     Private bCancelBackup As Boolean = False
+    ''' <summary>
+    ''' When the previous tick came, so that a late tick still finds the set second after it.
+    ''' </summary>
+    Private LastTick As Date = Now
 
     Private WithEvents zEvents As ZipEvents = New ZipEvents
     Private z_main As ZipArchive
@@ -104,11 +108,13 @@ Public Class frmProgress
     End Sub
 
     ''' <summary>
-    ''' Runs on every one-second tick. A backup starts only when the weekday matches and the current
-    ''' time, formatted as HH:mm:ss on a 24-hour clock, equals the stored time exactly (e.g.
-    ''' "14:05:00"). The backup then runs inside this tick.
+    ''' Runs on every one-second tick. A backup starts only when the weekday matches and the stored
+    ''' time (e.g. "14:05:00") falls after the previous tick and no later than this tick's time,
+    ''' formatted as HH:mm:ss on a 24-hour clock. The backup then runs inside this tick.
     ''' </summary>
     Private Sub count(ByVal MyObject As Object, ByVal myEventArgs As System.EventArgs)
+        Dim PreviousTick As Date = LastTick
+        LastTick = Now
 
         ' SetIconText shows this plain text only when the stored day is outside 0 to 6, so it
         ' means no backup is scheduled.
@@ -120,15 +126,17 @@ Public Class frmProgress
         Dim sTime(4) As String
         Dim sVal As String
 
-        sTime(0) = Format(DateTime.Now.Hour, "00")
+        sTime(0) = Format(LastTick.Hour, "00")
         sTime(1) = ":"
-        sTime(2) = Format(DateTime.Now.Minute, "00")
+        sTime(2) = Format(LastTick.Minute, "00")
         sTime(3) = ":"
-        sTime(4) = Format(Now.Second, "00")
+        sTime(4) = Format(LastTick.Second, "00")
 
         sVal = sTime(0) & sTime(1) & sTime(2) & sTime(3) & sTime(4)
 
-        If BackupTimeFormatted = sVal Then
+        ' HH:mm:ss text sorts in time order. On the first tick of a day, every time from midnight
+        ' counts.
+        If BackupTimeFormatted <= sVal And BackupTimeFormatted > If(PreviousTick.Date < LastTick.Date, "", PreviousTick.ToString("HH:mm:ss", Globalization.CultureInfo.InvariantCulture)) Then
             DoFullBackup()
         End If
 
@@ -144,18 +152,20 @@ Public Class frmProgress
         If File.Exists(sBase & Environment.UserName & ".dat") = True Then
             Dim sText As StreamReader = New StreamReader(sBase & Environment.UserName & ".dat")
 
-            BackupDayFormatted = sText.ReadLine
-            BackupTimeFormatted = sText.ReadLine
-            BackupDrive = sText.ReadLine
-            DoContacts = sText.ReadLine
-            DoDocuments = sText.ReadLine
-            DoFavorites = sText.ReadLine
-            DoMusic = sText.ReadLine
-            DoPictures = sText.ReadLine
-            LastBackup = sText.ReadLine
-            BackupTime = sText.ReadLine
-
-            sText.Close()
+            Try
+                BackupDayFormatted = sText.ReadLine
+                BackupTimeFormatted = sText.ReadLine
+                BackupDrive = sText.ReadLine
+                DoContacts = sText.ReadLine
+                DoDocuments = sText.ReadLine
+                DoFavorites = sText.ReadLine
+                DoMusic = sText.ReadLine
+                DoPictures = sText.ReadLine
+                LastBackup = sText.ReadLine
+                BackupTime = sText.ReadLine
+            Finally
+                sText.Close()
+            End Try
         Else
             BackupDayFormatted = 7
             BackupDrive = ""
@@ -171,9 +181,11 @@ Public Class frmProgress
     ''' </summary>
     Public Sub DoFullBackup()
 
-        ' Clears any cancel left over from the previous run. Exit is disabled until the backup
-        ' finishes.
+        ' Clears any cancel left over from the previous run, whose Cancel also disabled Cancel and
+        ' Hide. Exit is disabled until the backup finishes.
         bCancelBackup = False
+        cmdCancel.Enabled = True
+        cmdHide.Enabled = True
         ms1Exit.Enabled = False
 
         ''' Run the backup
@@ -195,7 +207,10 @@ Public Class frmProgress
         popW1.Message = "Scheduled Backup Operation Started"
         popW1.Show()
 
-        Dim zf7 As New DiskFile(Trim(bakfiledrv) & Environment.UserName & "-Backup.cbac")
+        ' The archive is written under a working name and takes the place of the last backup only
+        ' once it is complete, so a cancel or an error leaves that backup as it was.
+        Dim sBackupName As String = Trim(bakfiledrv) & Environment.UserName & "-Backup.cbac"
+        Dim zf7 As New DiskFile(sBackupName & ".tmp")
         If zf7.Exists() = True Then
             zf7.Delete()
         End If
@@ -203,10 +218,12 @@ Public Class frmProgress
         ' Create the empty zip archive.
         Me.z_main = New ZipArchive(zf7)
 
-        Me.z_main.DefaultEncryptionPassword = "YOUR-BACKUP-ARCHIVE-PASSWORD"
+        Me.z_main.DefaultEncryptionPassword = My.Settings.ArchivePassword
         Me.z_main.DefaultEncryptionMethod = EncryptionMethod.WinZipAes
         Me.z_main.DefaultEncryptionStrength = 256
 
+        Dim sInternalFolderList As StreamWriter = Nothing
+        Dim sFoldersList As StreamReader = Nothing
         Try
             If DoContacts = True Then
                 picContacts.Visible = True
@@ -308,11 +325,11 @@ Public Class frmProgress
             ' Custom folders are recorded as triples of user name, archive folder name and source
             ' path. Special folders are recorded as user name, path without root, and label. This
             ' file is added to the archive last.
-            Dim sInternalFolderList As StreamWriter = New StreamWriter(sSourceBase & "\CINCHBACKINTERNAL\CinchBack-Folders.dat")
+            sInternalFolderList = New StreamWriter(sSourceBase & "\CINCHBACKINTERNAL\CinchBack-Folders.dat")
 
             If File.Exists(sSourceBase & Environment.UserName & "-Folders.dat") = True Then
 
-                Dim sFoldersList As StreamReader = New StreamReader(sSourceBase & Environment.UserName & "-Folders.dat")
+                sFoldersList = New StreamReader(sSourceBase & Environment.UserName & "-Folders.dat")
 
                 While sFoldersList.Peek() <> -1
                     sUserFolder = sFoldersList.ReadLine()
@@ -381,6 +398,8 @@ Public Class frmProgress
             Dim dfDONE As DiskFolder = New DiskFolder(sSourceBase & "\CINCHBACKINTERNAL\")
             Dim zfDONE As ZippedFolder = New ZippedFolder(zf7, "\CINCHBACKINTERNAL")
             dfDONE.CopyFilesTo(zEvents, Me.z_main, zfDONE, True, True)
+            File.Delete(sBackupName)
+            File.Move(sBackupName & ".tmp", sBackupName)
 
             ' LastBackup changes only on success. It is persisted by WriteSettings at the end of
             ' this method.
@@ -388,6 +407,11 @@ Public Class frmProgress
             WriteEvent("Successful Backup", 0)
 
         Catch oran As Exception
+            ' The manifest and the folder list may still be open, and the incomplete archive is
+            ' not kept.
+            If sInternalFolderList IsNot Nothing Then sInternalFolderList.Close()
+            If sFoldersList IsNot Nothing Then sFoldersList.Close()
+            If zf7.Exists() = True Then zf7.Delete()
 
             ' The catch looks at InnerException, so the abort thrown from ByteProgression is
             ' expected to arrive wrapped in the exception that CopyFilesTo raises. Any other
@@ -427,9 +451,10 @@ Public Class frmProgress
     End Sub
 
     Private Sub frmProgress_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        ' Make sure only one copy of scheduling can be run.
-        If Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName).Length > 1 Then
+        ' Make sure only one copy of scheduling can be run in this user's session.
+        If Array.FindAll(Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName), Function(p) p.SessionId = Process.GetCurrentProcess.SessionId).Length > 1 Then
             Application.Exit()
+            Exit Sub
         End If
 
         Dim bExist As Boolean
@@ -485,7 +510,11 @@ Public Class frmProgress
     End Sub
 
     Private Sub fs1_Changed(ByVal sender As Object, ByVal e As System.IO.FileSystemEventArgs) Handles fs1.Changed
-        ReadSettings()
+        ' CinchBack may still be writing the file: the change that ends its write reads it again.
+        Try
+            ReadSettings()
+        Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is InvalidCastException
+        End Try
         SetIconText()
     End Sub
 
