@@ -5,12 +5,12 @@ Public Class frmDrives
     Public Sub GGDriveInfo()
         Dim Drive As DriveInfo
         Dim IconIndex As Integer = 0
-        Dim UserRemMsg As Boolean = False
+        Dim RemovableReady As Boolean = False
         Dim LVI As ListViewItem
         Dim SpaceCnt As Long = 0
-        Dim TotalTxt As String = ""
+        Dim TypeText As String = ""
         Dim Bytes As String = ""
-        Dim WithShortCut As Boolean = False
+        Dim RemovableSelected As Boolean = False
         ' Clearing first stops Refresh from listing each drive twice.
         lvDrives.Items.Clear()
         For Each Drive In DriveInfo.GetDrives
@@ -18,22 +18,22 @@ Public Class frmDrives
             Select Case Drive.DriveType
                 Case DriveType.CDRom ' 5
                     IconIndex = 1
-                    TotalTxt = "CD/DVD Drive"
+                    TypeText = "CD/DVD Drive"
                 Case DriveType.Fixed ' 3
                     IconIndex = 0
-                    TotalTxt = "Local Hard Drive"
+                    TypeText = "Local Hard Drive"
                 Case DriveType.Network ' 4
                     IconIndex = 3
-                    TotalTxt = "Network Drive"
+                    TypeText = "Network Drive"
                 Case DriveType.Removable ' 2
                     IconIndex = 4
-                    TotalTxt = "Removable Drive"
+                    TypeText = "Removable Drive"
                     ' This flag is set only for a ready removable drive, so that drive always gets
                     ' a row and is selected below.
-                    If Drive.IsReady Then UserRemMsg = True
+                    If Drive.IsReady Then RemovableReady = True
                 Case Else
                     IconIndex = 2
-                    TotalTxt = "Unknown Device"
+                    TypeText = "Unknown Device"
             End Select
             'Get Free Space
             If Drive.IsReady = True And Not IconIndex = 1 Then
@@ -41,7 +41,7 @@ Public Class frmDrives
                 ' so readers of the text must Trim it.
                 LVI = Me.lvDrives.Items.Add(Drive.Name & "   ", IconIndex)
                 LVI.SubItems.Add(Drive.VolumeLabel)
-                LVI.SubItems.Add(TotalTxt)
+                LVI.SubItems.Add(TypeText)
 
                 SpaceCnt = Drive.AvailableFreeSpace
                 ' The thresholds are powers of 1024. For example, 5,368,709,120 bytes is
@@ -62,12 +62,11 @@ Public Class frmDrives
                 LVI.SubItems.Add(Bytes)
                 LVI.SubItems.Add("Ready")
                 'Select the First Removable Option
-                If UserRemMsg Then
+                If RemovableReady Then
                     LVI.Selected() = True
                     ' Clearing the flag means only the first ready removable drive is preselected.
-                    ' WithShortCut records that a selection was made.
-                    UserRemMsg = False
-                    WithShortCut = True
+                    RemovableReady = False
+                    RemovableSelected = True
                 End If
             End If
 
@@ -77,7 +76,7 @@ Public Class frmDrives
             cmdSelect.Enabled = True
             ' Item 0 is selected only when no removable drive was already preselected, so the list
             ' keeps a single selection.
-            If UserRemMsg = False And WithShortCut = False Then lvDrives.Items(0).Selected() = True
+            If RemovableReady = False And RemovableSelected = False Then lvDrives.Items(0).Selected() = True
         Else
             ' With no ready drive listed, Select is disabled, so no empty drive can be stored.
             cmdSelect.Enabled = False

@@ -22,67 +22,67 @@ Public Class frmSchedule
 
 		Dim newDriveItem As ListViewItem
 		Dim imgIndex As Integer = 0
-		Dim empty As Boolean = False
-		Dim usarname As String = ""
-		Dim driveInfo As Long = 0
+		Dim driveSelected As Boolean = False
+		Dim driveType As String = ""
+		Dim freeSpace As Long = 0
 		Dim availSpace As String = ""
 
 		lvDrives.Items.Clear()
 
-		For Each dob As System.IO.DriveInfo In System.IO.DriveInfo.GetDrives()
+		For Each drive As System.IO.DriveInfo In System.IO.DriveInfo.GetDrives()
 
-			Select Case dob.DriveType
+			Select Case drive.DriveType
 
 				Case System.IO.DriveType.CDRom
 					imgIndex = 1
-					usarname = "CD/DVD Drive"
+					driveType = "CD/DVD Drive"
 
 				Case System.IO.DriveType.Fixed
 					imgIndex = 0
-					usarname = "Local Hard Drive"
+					driveType = "Local Hard Drive"
 
 				Case System.IO.DriveType.Network
 					imgIndex = 3
-					usarname = "Network Drive"
+					driveType = "Network Drive"
 
 				Case System.IO.DriveType.Removable
 					imgIndex = 4
-					usarname = "Removable Drive"
+					driveType = "Removable Drive"
 					' Once set, the flag is never cleared, so this and every later listed ready
 					' drive get selected. MultiSelect is off, so the last one holds.
-					If dob.IsReady Then
-						empty = True
+					If drive.IsReady Then
+						driveSelected = True
 					End If
 
 				Case Else
 					imgIndex = 2
-					usarname = "Unknown Device"
+					driveType = "Unknown Device"
 
 			End Select
 
 			' CD/DVD drives and drives that are not ready are never listed.
-			If dob.IsReady And dob.DriveType <> System.IO.DriveType.CDRom Then
+			If drive.IsReady And drive.DriveType <> System.IO.DriveType.CDRom Then
 				' The padded name is trimmed wherever it is read back.
-				newDriveItem = Me.lvDrives.Items.Add(dob.Name & "   ", imgIndex)
-				newDriveItem.SubItems.Add(dob.VolumeLabel)
-				newDriveItem.SubItems.Add(usarname)
-				driveInfo = dob.AvailableFreeSpace
+				newDriveItem = Me.lvDrives.Items.Add(drive.Name & "   ", imgIndex)
+				newDriveItem.SubItems.Add(drive.VolumeLabel)
+				newDriveItem.SubItems.Add(driveType)
+				freeSpace = drive.AvailableFreeSpace
 
 				' 1073741824 is 1024^3. For example, 5368709120 bytes shows as "5.00 GB", and 1536
 				' bytes shows as "1.50 KB".
-				If CLng(driveInfo) >= CLng(1073741824) Then
-					availSpace = Format((driveInfo / 1024) / 1024 / 1024, "#0.00") & " GB"
-				ElseIf CLng(driveInfo) >= CLng(1048576) Then
-					availSpace = Format((driveInfo / 1024) / 1024, "#0.00") & " MB"
-				ElseIf CLng(driveInfo) >= CLng(1024) Then
-					availSpace = Format(driveInfo / 1024, "#0.00") & " KB"
-				ElseIf CLng(driveInfo) < CLng(1024) Then
-					availSpace = Fix(driveInfo) & " Bytes"
+				If freeSpace >= 1073741824 Then
+					availSpace = Format((freeSpace / 1024) / 1024 / 1024, "#0.00") & " GB"
+				ElseIf freeSpace >= 1048576 Then
+					availSpace = Format((freeSpace / 1024) / 1024, "#0.00") & " MB"
+				ElseIf freeSpace >= 1024 Then
+					availSpace = Format(freeSpace / 1024, "#0.00") & " KB"
+				ElseIf freeSpace < 1024 Then
+					availSpace = Fix(freeSpace) & " Bytes"
 				End If
 
 				newDriveItem.SubItems.Add(availSpace)
 				newDriveItem.SubItems.Add("Ready")
-				If empty = True Then
+				If driveSelected = True Then
 					newDriveItem.Selected = True
 
 				End If
@@ -98,13 +98,13 @@ Public Class frmSchedule
 				' The saved drive is found by its name, padded as the rows are. A drive that is
 				' not listed finds nothing, the throw is swallowed, and the earlier selection stays.
 				lvDrives.FindItemWithText(My.Settings.BackupDrive & "   ", False, 0).Selected = True
-				empty = True
+				driveSelected = True
 			Catch ex As Exception
 			End Try
 
 			' Item 0 is the fallback only when no ready removable drive was seen and the saved
 			' index failed.
-			If Not empty Then
+			If Not driveSelected Then
 				lvDrives.Items(0).Selected = True
 			End If
 
@@ -193,7 +193,7 @@ Public Class frmSchedule
 
 	Private Sub cmdSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSelect.Click
 
-		Dim post As New Class1
+		Dim cls As New Class1
 		' With no drive selected, Select does nothing and the form stays open.
 		If lvDrives.SelectedItems.Count = 0 Then Exit Sub
 		My.Settings.BackupDay = cbDay.SelectedItem
@@ -377,7 +377,7 @@ Public Class frmSchedule
 
 		' This needs a selected drive. The button is disabled when the list is empty.
 		My.Settings.BackupDriveIndex = lvDrives.SelectedIndices(0)
-		post.WriteSettings()
+		cls.WriteSettings()
 
 		MsgBox("Your backup has been scheduled." & vbCrLf & vbCrLf _
 		& "The backup will be performed " & cbDay.SelectedItem & " at " _
@@ -398,13 +398,12 @@ Public Class frmSchedule
 
         If chkNo.Checked Then
 
-            Dim dowrite As New Class1
+            Dim cls As New Class1
 
-            Dim x As Long = CInt(MsgBox("This will clear any scheduled backups and turn off scheduling in CinchBack." & vbCrLf & vbCrLf _
- & "Clear scheduled backups?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Clear Scheduled Backup"))
+            Dim response As Long = MsgBox("This will clear any scheduled backups and turn off scheduling in CinchBack." & vbCrLf & vbCrLf _
+ & "Clear scheduled backups?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "Clear Scheduled Backup")
 
-            ' OK returns 1.
-            If x = 1 Then
+            If response = MsgBoxResult.Ok Then
 
                 My.Settings.BackupDay = ""
                 My.Settings.BackupDayFormatted = 7
@@ -422,7 +421,7 @@ Public Class frmSchedule
                 Exit Sub
 
             End If
-            dowrite.WriteSettings()
+            cls.WriteSettings()
             Me.Close()
             Me.Dispose()
 
