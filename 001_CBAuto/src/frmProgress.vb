@@ -34,11 +34,11 @@ Public Class frmProgress
     ''' </summary>
     Public Sub WriteEvent(ByVal sEvent As String, ByVal iCode As Integer)
         Dim sBase As String = Application.StartupPath & "\" & Environment.UserName & "\"
-        Dim sText As StreamWriter = File.AppendText(sBase & Environment.UserName & "-History.dat")
-        sText.WriteLine(iCode)
-        sText.WriteLine(Now())
-        sText.WriteLine(sEvent)
-        sText.Close()
+        Dim objWriter As StreamWriter = File.AppendText(sBase & Environment.UserName & "-History.dat")
+        objWriter.WriteLine(iCode)
+        objWriter.WriteLine(Now())
+        objWriter.WriteLine(sEvent)
+        objWriter.Close()
     End Sub
 
     ''' <summary>
@@ -58,20 +58,20 @@ Public Class frmProgress
             End Try
         End If
 
-        Dim sText As StreamWriter = New StreamWriter(sBase & Environment.UserName & ".dat")
+        Dim objWriter As StreamWriter = New StreamWriter(sBase & Environment.UserName & ".dat")
 
-        sText.WriteLine(BackupDayFormatted)
-        sText.WriteLine(BackupTimeFormatted)
-        sText.WriteLine(BackupDrive)
-        sText.WriteLine(DoContacts)
-        sText.WriteLine(DoDocuments)
-        sText.WriteLine(DoFavorites)
-        sText.WriteLine(DoMusic)
-        sText.WriteLine(DoPictures)
-        sText.WriteLine(LastBackup)
-        sText.WriteLine(BackupTime)
+        objWriter.WriteLine(BackupDayFormatted)
+        objWriter.WriteLine(BackupTimeFormatted)
+        objWriter.WriteLine(BackupDrive)
+        objWriter.WriteLine(DoContacts)
+        objWriter.WriteLine(DoDocuments)
+        objWriter.WriteLine(DoFavorites)
+        objWriter.WriteLine(DoMusic)
+        objWriter.WriteLine(DoPictures)
+        objWriter.WriteLine(LastBackup)
+        objWriter.WriteLine(BackupTime)
 
-        sText.Close()
+        objWriter.Close()
 
     End Sub
 
@@ -112,7 +112,7 @@ Public Class frmProgress
     ''' time (e.g. "14:05:00") falls after the previous tick and no later than this tick's time,
     ''' formatted as HH:mm:ss on a 24-hour clock. The backup then runs inside this tick.
     ''' </summary>
-    Private Sub count(ByVal MyObject As Object, ByVal myEventArgs As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal MyObject As Object, ByVal myEventArgs As System.EventArgs)
         Dim PreviousTick As Date = LastTick
         LastTick = Now
 
@@ -123,16 +123,7 @@ Public Class frmProgress
         ' The default 7 never matches.
         If BackupDayFormatted <> Now.DayOfWeek Then Exit Sub
 
-        Dim sTime(4) As String
-        Dim sVal As String
-
-        sTime(0) = Format(LastTick.Hour, "00")
-        sTime(1) = ":"
-        sTime(2) = Format(LastTick.Minute, "00")
-        sTime(3) = ":"
-        sTime(4) = Format(LastTick.Second, "00")
-
-        sVal = sTime(0) & sTime(1) & sTime(2) & sTime(3) & sTime(4)
+        Dim sVal As String = LastTick.ToString("HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
 
         ' HH:mm:ss text sorts in time order. On the first tick of a day, every time from midnight
         ' counts.
@@ -150,21 +141,21 @@ Public Class frmProgress
         ' Read all settings.
         Dim sBase As String = Application.StartupPath & "\" & Environment.UserName & "\"
         If File.Exists(sBase & Environment.UserName & ".dat") = True Then
-            Dim sText As StreamReader = New StreamReader(sBase & Environment.UserName & ".dat")
+            Dim objReader As StreamReader = New StreamReader(sBase & Environment.UserName & ".dat")
 
             Try
-                BackupDayFormatted = sText.ReadLine
-                BackupTimeFormatted = sText.ReadLine
-                BackupDrive = sText.ReadLine
-                DoContacts = sText.ReadLine
-                DoDocuments = sText.ReadLine
-                DoFavorites = sText.ReadLine
-                DoMusic = sText.ReadLine
-                DoPictures = sText.ReadLine
-                LastBackup = sText.ReadLine
-                BackupTime = sText.ReadLine
+                BackupDayFormatted = objReader.ReadLine
+                BackupTimeFormatted = objReader.ReadLine
+                BackupDrive = objReader.ReadLine
+                DoContacts = objReader.ReadLine
+                DoDocuments = objReader.ReadLine
+                DoFavorites = objReader.ReadLine
+                DoMusic = objReader.ReadLine
+                DoPictures = objReader.ReadLine
+                LastBackup = objReader.ReadLine
+                BackupTime = objReader.ReadLine
             Finally
-                sText.Close()
+                objReader.Close()
             End Try
         Else
             BackupDayFormatted = 7
@@ -199,8 +190,6 @@ Public Class frmProgress
         Dim pMusic As String = "" ' My Music
         Dim pPics As String = "" ' My Pictures
 
-        Dim bakfiledrv As String = ""
-        bakfiledrv = BackupDrive
         niMain.Text = "CinchBack - Scheduled Backup in Progress"
 
         popW1.MsgImageIndex = 0
@@ -209,21 +198,21 @@ Public Class frmProgress
 
         ' The archive is written under a working name and takes the place of the last backup only
         ' once it is complete, so a cancel or an error leaves that backup as it was.
-        Dim sBackupName As String = Trim(bakfiledrv) & Environment.UserName & "-Backup.cbac"
-        Dim zf7 As New DiskFile(sBackupName & ".tmp")
-        If zf7.Exists() = True Then
-            zf7.Delete()
+        Dim sBackupName As String = Trim(BackupDrive) & Environment.UserName & "-Backup.cbac"
+        Dim backupFile As New DiskFile(sBackupName & ".tmp")
+        If backupFile.Exists() = True Then
+            backupFile.Delete()
         End If
 
         ' Create the empty zip archive.
-        Me.z_main = New ZipArchive(zf7)
+        Me.z_main = New ZipArchive(backupFile)
 
         Me.z_main.DefaultEncryptionPassword = My.Settings.ArchivePassword
         Me.z_main.DefaultEncryptionMethod = EncryptionMethod.WinZipAes
         Me.z_main.DefaultEncryptionStrength = 256
 
-        Dim sInternalFolderList As StreamWriter = Nothing
-        Dim sFoldersList As StreamReader = Nothing
+        Dim swInternalFolderList As StreamWriter = Nothing
+        Dim srFoldersList As StreamReader = Nothing
         Try
             If DoContacts = True Then
                 picContacts.Visible = True
@@ -233,9 +222,9 @@ Public Class frmProgress
                 pContacts = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
 
                 pContacts = Mid(pContacts, 1, Len(pContacts) - 7) & "Contacts"
-                Dim dfcontacts As DiskFolder = New DiskFolder(pContacts)
-                Dim zf2Contacts As ZippedFolder = New ZippedFolder(zf7, Mid(pContacts, 4, Len(pContacts) - 3))
-                dfcontacts.CopyFilesTo(zEvents, Me.z_main, zf2Contacts, True, True)
+                Dim sourceContactsFold As DiskFolder = New DiskFolder(pContacts)
+                Dim backupContactsFold As ZippedFolder = New ZippedFolder(backupFile, Mid(pContacts, 4, Len(pContacts) - 3))
+                sourceContactsFold.CopyFilesTo(zEvents, Me.z_main, backupContactsFold, True, True)
 
             End If
 
@@ -249,9 +238,9 @@ Public Class frmProgress
                 pbMain.Value = 0
                 pDocs = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
 
-                Dim dfdocs As DiskFolder = New DiskFolder(pDocs)
-                Dim zf2docs As ZippedFolder = New ZippedFolder(zf7, Mid(pDocs, 4, Len(pDocs) - 3))
-                dfdocs.CopyFilesTo(zEvents, Me.z_main, zf2docs, True, True)
+                Dim sourceDocumentsFold As DiskFolder = New DiskFolder(pDocs)
+                Dim backupDocumentsFold As ZippedFolder = New ZippedFolder(backupFile, Mid(pDocs, 4, Len(pDocs) - 3))
+                sourceDocumentsFold.CopyFilesTo(zEvents, Me.z_main, backupDocumentsFold, True, True)
 
             End If
             Application.DoEvents()
@@ -267,9 +256,9 @@ Public Class frmProgress
 
                 pFav = Environment.GetFolderPath(Environment.SpecialFolder.Favorites)
 
-                Dim dffavourites As DiskFolder = New DiskFolder(pFav)
-                Dim zf2favourites As ZippedFolder = New ZippedFolder(zf7, Mid(pFav, 4, Len(pFav) - 3))
-                dffavourites.CopyFilesTo(zEvents, Me.z_main, zf2favourites, True, True)
+                Dim sourceFavoritesFold As DiskFolder = New DiskFolder(pFav)
+                Dim backupFavoritesFold As ZippedFolder = New ZippedFolder(backupFile, Mid(pFav, 4, Len(pFav) - 3))
+                sourceFavoritesFold.CopyFilesTo(zEvents, Me.z_main, backupFavoritesFold, True, True)
 
             End If
             Application.DoEvents()
@@ -283,9 +272,9 @@ Public Class frmProgress
                 pbMain.Value = 0
                 pMusic = Environment.GetFolderPath(Environment.SpecialFolder.MyMusic)
 
-                Dim dfmusic As DiskFolder = New DiskFolder(pMusic)
-                Dim zf2music As ZippedFolder = New ZippedFolder(zf7, Mid(pMusic, 4, Len(pMusic) - 3))
-                dfmusic.CopyFilesTo(zEvents, Me.z_main, zf2music, True, True)
+                Dim sourceMusicFold As DiskFolder = New DiskFolder(pMusic)
+                Dim backupMusicFold As ZippedFolder = New ZippedFolder(backupFile, Mid(pMusic, 4, Len(pMusic) - 3))
+                sourceMusicFold.CopyFilesTo(zEvents, Me.z_main, backupMusicFold, True, True)
 
             End If
             Application.DoEvents()
@@ -299,9 +288,9 @@ Public Class frmProgress
                 pbMain.Value = 0
                 pPics = Environment.GetFolderPath(Environment.SpecialFolder.MyPictures)
 
-                Dim dfpictures As DiskFolder = New DiskFolder(pPics)
-                Dim zf2pictures As ZippedFolder = New ZippedFolder(zf7, Mid(pPics, 4, Len(pPics) - 3))
-                dfpictures.CopyFilesTo(zEvents, Me.z_main, zf2pictures, True, True)
+                Dim sourcePicturesFold As DiskFolder = New DiskFolder(pPics)
+                Dim backupPicturesFold As ZippedFolder = New ZippedFolder(backupFile, Mid(pPics, 4, Len(pPics) - 3))
+                sourcePicturesFold.CopyFilesTo(zEvents, Me.z_main, backupPicturesFold, True, True)
 
 
             End If
@@ -316,23 +305,21 @@ Public Class frmProgress
             Dim sUserFolder As String = ""
             Dim sFolderName As String = ""
 
-            Dim bExist As Boolean
-            bExist = System.IO.Directory.Exists(sSourceBase & "\CINCHBACKINTERNAL\")
-            If bExist = False Then
+            If Not System.IO.Directory.Exists(sSourceBase & "\CINCHBACKINTERNAL\") Then
                 System.IO.Directory.CreateDirectory(sSourceBase & "\CINCHBACKINTERNAL\")
             End If
 
             ' Custom folders are recorded as triples of user name, archive folder name and source
             ' path. Special folders are recorded as user name, path without root, and label. This
             ' file is added to the archive last.
-            sInternalFolderList = New StreamWriter(sSourceBase & "\CINCHBACKINTERNAL\CinchBack-Folders.dat")
+            swInternalFolderList = New StreamWriter(sSourceBase & "\CINCHBACKINTERNAL\CinchBack-Folders.dat")
 
             If File.Exists(sSourceBase & Environment.UserName & "-Folders.dat") = True Then
 
-                sFoldersList = New StreamReader(sSourceBase & Environment.UserName & "-Folders.dat")
+                srFoldersList = New StreamReader(sSourceBase & Environment.UserName & "-Folders.dat")
 
-                While sFoldersList.Peek() <> -1
-                    sUserFolder = sFoldersList.ReadLine()
+                While srFoldersList.Peek() <> -1
+                    sUserFolder = srFoldersList.ReadLine()
                     picUserFolder.Visible = True
                     lblMain.Text = "Working on " & sUserFolder & "..."
                     lblMain.Refresh()
@@ -344,18 +331,18 @@ Public Class frmProgress
                     ' characters) gives Mid(…, 4, 8) = "Projects".
                     sFolderName = Mid(sUserFolder, 4, Len(sUserFolder) - 4)
 
-                    Dim dfUserFolder As DiskFolder = New DiskFolder(sUserFolder)
-                    Dim zf2UserFolder As ZippedFolder = New ZippedFolder(zf7, "\" & sFolderName)
-                    dfUserFolder.CopyFilesTo(zEvents, Me.z_main, zf2UserFolder, True, True)
+                    Dim sourceCustomFold As DiskFolder = New DiskFolder(sUserFolder)
+                    Dim backupCustomFold As ZippedFolder = New ZippedFolder(backupFile, "\" & sFolderName)
+                    sourceCustomFold.CopyFilesTo(zEvents, Me.z_main, backupCustomFold, True, True)
 
-                    sInternalFolderList.WriteLine(Environment.UserName)
-                    sInternalFolderList.WriteLine(sFolderName)
-                    sInternalFolderList.WriteLine(sUserFolder)
+                    swInternalFolderList.WriteLine(Environment.UserName)
+                    swInternalFolderList.WriteLine(sFolderName)
+                    swInternalFolderList.WriteLine(sUserFolder)
 
 
                 End While
 
-                sFoldersList.Close()
+                srFoldersList.Close()
 
             End If
             Application.DoEvents()
@@ -365,39 +352,39 @@ Public Class frmProgress
             lblMain.Refresh()
 
             If DoContacts = True Then
-                sInternalFolderList.WriteLine(Environment.UserName)
-                sInternalFolderList.WriteLine(Mid(pContacts, 4, Len(pContacts) - 3))
-                sInternalFolderList.WriteLine("My Contacts")
+                swInternalFolderList.WriteLine(Environment.UserName)
+                swInternalFolderList.WriteLine(Mid(pContacts, 4, Len(pContacts) - 3))
+                swInternalFolderList.WriteLine("My Contacts")
             End If
             If DoDocuments = True Then
-                sInternalFolderList.WriteLine(Environment.UserName)
-                sInternalFolderList.WriteLine(Mid(pDocs, 4, Len(pDocs) - 3))
-                sInternalFolderList.WriteLine("My Documents")
+                swInternalFolderList.WriteLine(Environment.UserName)
+                swInternalFolderList.WriteLine(Mid(pDocs, 4, Len(pDocs) - 3))
+                swInternalFolderList.WriteLine("My Documents")
             End If
             If DoFavorites = True Then
-                sInternalFolderList.WriteLine(Environment.UserName)
-                sInternalFolderList.WriteLine(Mid(pFav, 4, Len(pFav) - 3))
-                sInternalFolderList.WriteLine("My Favorites")
+                swInternalFolderList.WriteLine(Environment.UserName)
+                swInternalFolderList.WriteLine(Mid(pFav, 4, Len(pFav) - 3))
+                swInternalFolderList.WriteLine("My Favorites")
             End If
             If DoMusic = True Then
-                sInternalFolderList.WriteLine(Environment.UserName)
-                sInternalFolderList.WriteLine(Mid(pMusic, 4, Len(pMusic) - 3))
-                sInternalFolderList.WriteLine("My Music")
+                swInternalFolderList.WriteLine(Environment.UserName)
+                swInternalFolderList.WriteLine(Mid(pMusic, 4, Len(pMusic) - 3))
+                swInternalFolderList.WriteLine("My Music")
 
             End If
             If DoPictures = True Then
-                sInternalFolderList.WriteLine(Environment.UserName)
-                sInternalFolderList.WriteLine(Mid(pPics, 4, Len(pPics) - 3))
-                sInternalFolderList.WriteLine("My Pictures")
+                swInternalFolderList.WriteLine(Environment.UserName)
+                swInternalFolderList.WriteLine(Mid(pPics, 4, Len(pPics) - 3))
+                swInternalFolderList.WriteLine("My Pictures")
             End If
 
             ' Must be closed before the folder is copied, so the list is complete and no longer
             ' held open.
-            sInternalFolderList.Close()
+            swInternalFolderList.Close()
 
-            Dim dfDONE As DiskFolder = New DiskFolder(sSourceBase & "\CINCHBACKINTERNAL\")
-            Dim zfDONE As ZippedFolder = New ZippedFolder(zf7, "\CINCHBACKINTERNAL")
-            dfDONE.CopyFilesTo(zEvents, Me.z_main, zfDONE, True, True)
+            Dim internalFolder As DiskFolder = New DiskFolder(sSourceBase & "\CINCHBACKINTERNAL\")
+            Dim backupInternalFolder As ZippedFolder = New ZippedFolder(backupFile, "\CINCHBACKINTERNAL")
+            internalFolder.CopyFilesTo(zEvents, Me.z_main, backupInternalFolder, True, True)
             File.Delete(sBackupName)
             File.Move(sBackupName & ".tmp", sBackupName)
 
@@ -406,17 +393,17 @@ Public Class frmProgress
             LastBackup = "Last Backup: " & Now()
             WriteEvent("Successful Backup", 0)
 
-        Catch oran As Exception
+        Catch ex As Exception
             ' The manifest and the folder list may still be open, and the incomplete archive is
             ' not kept.
-            If sInternalFolderList IsNot Nothing Then sInternalFolderList.Close()
-            If sFoldersList IsNot Nothing Then sFoldersList.Close()
-            If zf7.Exists() = True Then zf7.Delete()
+            If swInternalFolderList IsNot Nothing Then swInternalFolderList.Close()
+            If srFoldersList IsNot Nothing Then srFoldersList.Close()
+            If backupFile.Exists() = True Then backupFile.Delete()
 
             ' The catch looks at InnerException, so the abort thrown from ByteProgression is
             ' expected to arrive wrapped in the exception that CopyFilesTo raises. Any other
             ' failure is reported as a drive error.
-            If TypeOf oran.InnerException Is frmProgress.CustomAbortException Then
+            If TypeOf ex.InnerException Is frmProgress.CustomAbortException Then
                 popW1.MsgImageIndex = 2
                 popW1.Message = "User Cancelled Scheduled Backup"
                 popW1.Show()
@@ -457,13 +444,11 @@ Public Class frmProgress
             Exit Sub
         End If
 
-        Dim bExist As Boolean
         Dim sBaseFolder As String = Application.StartupPath & "\" & Environment.UserName & "\"
 
 
         Try
-            bExist = System.IO.Directory.Exists(sBaseFolder)
-            If bExist = False Then
+            If Not System.IO.Directory.Exists(sBaseFolder) Then
                 System.IO.Directory.CreateDirectory(sBaseFolder)
             End If
 
@@ -485,8 +470,8 @@ Public Class frmProgress
 
         SetIconText()
 
-        ' A one-second interval matches the second-resolution time comparison in count.
-        AddHandler Timer1.Tick, New EventHandler(AddressOf Me.count)
+        ' A one-second interval matches the second-resolution time comparison in Timer1_Tick.
+        AddHandler Timer1.Tick, New EventHandler(AddressOf Me.Timer1_Tick)
         Timer1.Interval = 1000
 
         Timer1.Start()
@@ -601,8 +586,7 @@ Public Class frmProgress
     Private Sub ms1Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ms1Exit.Click
         Dim ans As Long
         ans = MsgBox("Any scheduled backups will not be performed if the CinchBack Scheduler is shut down." & vbNewLine & vbNewLine & "Shut down the Scheduler anyway?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Shut Down")
-        ' MsgBox returns 1 for OK.
-        If ans = 1 Then
+        If ans = MsgBoxResult.Ok Then
             Me.Close()
         Else : Exit Sub
         End If
