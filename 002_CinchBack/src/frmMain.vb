@@ -20,7 +20,7 @@ Public Class frmMain
     ''' state set by the designer and by Load.
     ''' </summary>
     Public Sub CheckItemFolders()
-        Dim strContactsFolder As String = ""
+        Dim strFolder As String = ""
         Dim bContacts As Boolean
         Dim bDocuments As Boolean
         Dim bFavorites As Boolean
@@ -34,12 +34,12 @@ Public Class frmMain
         Try
             'To find the My Contacts folder, use Desktop specialfolder, strip off last 7 letters,
             'then  add the word Contacts
-            strContactsFolder = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
+            strFolder = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
             ' The last 7 characters are the length of "Desktop". For example,
             ' C:\Users\name\Desktop becomes C:\Users\name\Contacts. A path shorter than 7
             ' characters makes Mid throw, and the Catch below handles that.
-            strContactsFolder = Mid(strContactsFolder, 1, Len(strContactsFolder) - 7) & "Contacts"
-            bContacts = Directory.Exists(strContactsFolder)
+            strFolder = Mid(strFolder, 1, Len(strFolder) - 7) & "Contacts"
+            bContacts = Directory.Exists(strFolder)
             If bContacts = False Then
                 'Folder not found
                 picContacts.Visible = False
@@ -66,12 +66,12 @@ Public Class frmMain
         End Try
 
         'My Documents folder test
-        strContactsFolder = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
+        strFolder = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
 
         Try
             ' Directory.Exists returns False rather than throwing for a bad or empty path. The
             ' Catch is there as a fallback.
-            bDocuments = Directory.Exists(strContactsFolder)
+            bDocuments = Directory.Exists(strFolder)
             If bDocuments = False Then
                 'Folder not found
                 picDocuments.Visible = False
@@ -98,10 +98,10 @@ Public Class frmMain
         End Try
 
         'Favorites folder test
-        strContactsFolder = Environment.GetFolderPath(Environment.SpecialFolder.Favorites)
+        strFolder = Environment.GetFolderPath(Environment.SpecialFolder.Favorites)
 
         Try
-            bFavorites = Directory.Exists(strContactsFolder)
+            bFavorites = Directory.Exists(strFolder)
             If bFavorites = False Then
                 'Folder not found
                 picFavorites.Visible = False
@@ -128,10 +128,10 @@ Public Class frmMain
         End Try
 
         'Music folder test
-        strContactsFolder = Environment.GetFolderPath(Environment.SpecialFolder.MyMusic)
+        strFolder = Environment.GetFolderPath(Environment.SpecialFolder.MyMusic)
 
         Try
-            bMusic = Directory.Exists(strContactsFolder)
+            bMusic = Directory.Exists(strFolder)
             If bMusic = False Then
                 'Folder not found
                 picMusic.Visible = False
@@ -159,10 +159,10 @@ Public Class frmMain
 
 
         'Pictures folder test
-        strContactsFolder = Environment.GetFolderPath(Environment.SpecialFolder.MyPictures)
+        strFolder = Environment.GetFolderPath(Environment.SpecialFolder.MyPictures)
 
         Try
-            bPictures = Directory.Exists(strContactsFolder)
+            bPictures = Directory.Exists(strFolder)
             If bPictures = False Then
                 'Folder not found
                 picPictures.Visible = False
@@ -235,7 +235,7 @@ Public Class frmMain
         Dim sConstFoldPictures As String = ""
         Dim lines As Integer
         Dim cls As New Class1
-        Dim LineTotalLabel As String
+        Dim sUserFolder As String
         Dim strMainFolder As String
         Dim srFile As StreamReader
         Dim fs As Class1.FileSearch
@@ -361,7 +361,7 @@ Public Class frmMain
         strMainFolder = Application.StartupPath & "\" & Environment.UserName & "\"
 
         'Check to see if the user's -Folders.dat file exists, if so, then add them in and scan
-        LineTotalLabel = ""
+        sUserFolder = ""
         lines = 0
         ' The file holds one full folder path per line. These folders count toward the totals only
         ' and get no label of their own.
@@ -369,10 +369,10 @@ Public Class frmMain
             'Open file and read all lines and add in user defined folders for scanning of file count and size
             srFile = New StreamReader(strMainFolder & Environment.UserName & "-Folders.dat")
             Do While srFile.Peek <> -1
-                LineTotalLabel = srFile.ReadLine
+                sUserFolder = srFile.ReadLine
 
                 Application.DoEvents()
-                cbSize = cls.GetFolderSize(LineTotalLabel)
+                cbSize = cls.GetFolderSize(sUserFolder)
                 FullSize = FullSize + cbSize
                 If cbSize >= 1073741824 Then
                     strSize = Format((cbSize / 1024) / 1024 / 1024, "#0.00") & " GB"
@@ -383,7 +383,7 @@ Public Class frmMain
                 ElseIf cbSize < 1024 Then
                     strSize = Fix(cbSize) & " Bytes"
                 End If
-                Dim dir As New DirectoryInfo(LineTotalLabel)
+                Dim dir As New DirectoryInfo(sUserFolder)
                 Dim udf As Class1.FileSearch = New Class1.FileSearch(dir, "*", "*")
                 udf.Search(Nothing, Nothing, Nothing)
                 FullFileCount = FullFileCount + udf.Files.Count
@@ -422,7 +422,7 @@ Public Class frmMain
     ''' the last backup stays.
     ''' </summary>
     Public Sub DoFullBackup()
-        Dim CurrCount As Integer
+        Dim iResult As Integer
         Dim cls As New Class1
         ' Clears any cancel request left over from an earlier run. Otherwise the first progress
         ' event would abort this backup.
@@ -441,7 +441,7 @@ Public Class frmMain
         Dim sConstFoldPictures As String = ""
         Dim EventResult As String = ""
         Dim strDrive As String = ""
-        CurrCount = 0
+        iResult = 0
         ' Requires a selected drive in frmDrives, because SelectedItems(0) throws when nothing is
         ' selected. The trimmed text is joined directly to the file name, so it must end with a
         ' backslash: "E:\" gives E:\<user>-Backup.cbac.
@@ -562,7 +562,7 @@ Public Class frmMain
             Dim strmainFold As String
             strmainFold = Application.StartupPath & "\" & Environment.UserName & "\"
 
-            Dim sDirLabel As String = ""
+            Dim sUserFolder As String = ""
             Dim strName As String = ""
             ' The manifest is built in a working folder under the user's folder and later copied
             ' into the archive as \CINCHBACKINTERNAL.
@@ -575,16 +575,16 @@ Public Class frmMain
             If File.Exists(strmainFold & Environment.UserName & "-Folders.dat") Then
                 srFile = New StreamReader(strmainFold & Environment.UserName & "-Folders.dat")
                 Do While srFile.Peek <> -1
-                    sDirLabel = srFile.ReadLine
+                    sUserFolder = srFile.ReadLine
                     frmProgress.picUserFolder.Visible = True
-                    frmProgress.lblMain.Text = "Working on " & sDirLabel & "..."
+                    frmProgress.lblMain.Text = "Working on " & sUserFolder & "..."
                     frmProgress.lblMain.Refresh()
                     frmProgress.pbMain.Value = 0
                     ' Drops the drive root and the final character. For example, "D:\Photos\"
                     ' becomes "Photos", which is used as the archive folder name.
-                    strName = Mid(sDirLabel, 4, Len(sDirLabel) - 4)
+                    strName = Mid(sUserFolder, 4, Len(sUserFolder) - 4)
 
-                    Dim sourceCustomFold As New DiskFolder(sDirLabel)
+                    Dim sourceCustomFold As New DiskFolder(sUserFolder)
                     Dim backupCustomFold As New ZippedFolder(backupFile, "\" & strName)
 
                     'Create new zip folder object and add in backup folders
@@ -594,7 +594,7 @@ Public Class frmMain
                     'restoring
                     swFile.WriteLine(Environment.UserName) 'Line 1 - Name
                     swFile.WriteLine(strName) 'Line 2 - Path\Folder
-                    swFile.WriteLine(sDirLabel) 'Line 3 - Full path for zip comparison test
+                    swFile.WriteLine(sUserFolder) 'Line 3 - Full path for zip comparison test
 
                 Loop
                 srFile.Close()
@@ -638,10 +638,10 @@ Public Class frmMain
 
             ' Copy Cinchback-Folders.dat file with details to zip file on disk
 
-            Dim mFolder As DiskFolder
-            mFolder = New DiskFolder(strmainFold & "\CINCHBACKINTERNAL\")
-            Dim backupMFolder As New ZippedFolder(backupFile, "\CINCHBACKINTERNAL")
-            mFolder.CopyFilesTo(zEvents, z_main, backupMFolder, True, True)
+            Dim internalFolder As DiskFolder
+            internalFolder = New DiskFolder(strmainFold & "\CINCHBACKINTERNAL\")
+            Dim backupInternalFolder As New ZippedFolder(backupFile, "\CINCHBACKINTERNAL")
+            internalFolder.CopyFilesTo(zEvents, z_main, backupInternalFolder, True, True)
 
             Application.DoEvents()
             File.Delete(sBackupName)
@@ -653,7 +653,7 @@ Public Class frmMain
             cls.WriteEvent("Successful Backup", 0)
             EventResult = "Successful Backup"
             ' 1 means success. Both cancel and error use 2.
-            CurrCount = 1
+            iResult = 1
             'Write out settings so that ini file knows a backup was actuially performed
             cls.WriteSettings()
 
@@ -667,14 +667,14 @@ Public Class frmMain
                 popW1.Show()
                 cls.WriteEvent("User Cancelled Backup", 1)
                 EventResult = "User Cancelled Backup"
-                CurrCount = 2
+                iResult = 2
             Else
                 popW1.MsgImageIndex = 1
                 popW1.Message = "Backup Error - Check Backup Drive"
                 popW1.Show()
                 cls.WriteEvent("Backup Error - Check Backup Drive", 1)
                 EventResult = "Backup Error - Check Backup Drive"
-                CurrCount = 2
+                iResult = 2
             End If
         End Try
 
@@ -685,7 +685,7 @@ Public Class frmMain
 
         ' Any result other than success removes the working file, so no incomplete backup is left on
         ' the drive and the last backup stays.
-        If CurrCount = 1 Then
+        If iResult = 1 Then
             'Good result, show good results screen and filename
             frmComplete.picGood.Visible = True
             frmComplete.picBad.Visible = False

@@ -249,7 +249,7 @@ Public Class frmRestore
     End Sub
 
     Private Sub zEvents_ByteProgression(ByVal sender As Object, ByVal e As Xceed.FileSystem.ByteProgressionEventArgs) Handles zEvents.ByteProgression
-        Me.pb1.Value = CInt(e.AllFilesBytes.Percent)
+        Me.pb1.Value = e.AllFilesBytes.Percent
         System.Windows.Forms.Application.DoEvents()
     End Sub
 
