@@ -1,6 +1,6 @@
 Imports CinchBack
 
-''' <summary>The jobs of the Backup Centre, through its own forms as the program joins them.</summary>
+''' <summary>What the Backup Centre does, tried through its own forms as the program joins them.</summary>
 Public Class CinchBackTests
 
     <Fact>

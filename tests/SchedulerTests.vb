@@ -1,4 +1,4 @@
-''' <summary>The jobs of the tray scheduler, through its own frmProgress as the program starts it.</summary>
+''' <summary>What the tray scheduler does, tried through its own frmProgress as the program starts it.</summary>
 Public Class SchedulerTests
 
     Private Shared Function StartScheduler() As CBAuto.frmProgress
