@@ -21,11 +21,6 @@ Public Class frmMain
     ''' </summary>
     Public Sub CheckItemFolders()
         Dim strFolder As String = ""
-        Dim bContacts As Boolean
-        Dim bDocuments As Boolean
-        Dim bFavorites As Boolean
-        Dim bMusic As Boolean
-        Dim bPictures As Boolean
         'Checks for the existance of all user selectable 'items' used by the system
         'to allow this program to backup and restore. Checks are on the files of
         'MyContacts, Favorites, Music, Pictures and Documents folders
@@ -39,8 +34,7 @@ Public Class frmMain
             ' C:\Users\name\Desktop becomes C:\Users\name\Contacts. A path shorter than 7
             ' characters makes Mid throw, and the Catch below handles that.
             strFolder = Mid(strFolder, 1, Len(strFolder) - 7) & "Contacts"
-            bContacts = Directory.Exists(strFolder)
-            If bContacts = False Then
+            If Not Directory.Exists(strFolder) Then
                 'Folder not found
                 picContacts.Visible = False
                 picContactsBW.Visible = True
@@ -71,8 +65,7 @@ Public Class frmMain
         Try
             ' Directory.Exists returns False rather than throwing for a bad or empty path. The
             ' Catch is there as a fallback.
-            bDocuments = Directory.Exists(strFolder)
-            If bDocuments = False Then
+            If Not Directory.Exists(strFolder) Then
                 'Folder not found
                 picDocuments.Visible = False
                 picDocumentsBW.Visible = True
@@ -101,8 +94,7 @@ Public Class frmMain
         strFolder = Environment.GetFolderPath(Environment.SpecialFolder.Favorites)
 
         Try
-            bFavorites = Directory.Exists(strFolder)
-            If bFavorites = False Then
+            If Not Directory.Exists(strFolder) Then
                 'Folder not found
                 picFavorites.Visible = False
                 picFavoritesBW.Visible = True
@@ -131,8 +123,7 @@ Public Class frmMain
         strFolder = Environment.GetFolderPath(Environment.SpecialFolder.MyMusic)
 
         Try
-            bMusic = Directory.Exists(strFolder)
-            If bMusic = False Then
+            If Not Directory.Exists(strFolder) Then
                 'Folder not found
                 picMusic.Visible = False
                 picMusicBW.Visible = True
@@ -162,8 +153,7 @@ Public Class frmMain
         strFolder = Environment.GetFolderPath(Environment.SpecialFolder.MyPictures)
 
         Try
-            bPictures = Directory.Exists(strFolder)
-            If bPictures = False Then
+            If Not Directory.Exists(strFolder) Then
                 'Folder not found
                 picPictures.Visible = False
                 picPicturesBW.Visible = True
@@ -194,14 +184,12 @@ Public Class frmMain
 
     Public Sub CreateMainDir()
         Dim strMainFolder As String
-        Dim DirExist As Boolean
 
         'Attempts to create cbac main folder for backups
         'Check to see if this folder exists, of not, create it
         strMainFolder = Application.StartupPath & "\" & Environment.UserName & "\"
         Try
-            DirExist = Directory.Exists(strMainFolder)
-            If DirExist = False Then
+            If Not Directory.Exists(strMainFolder) Then
                 'Create it, it is not there
                 Directory.CreateDirectory(strMainFolder)
             End If

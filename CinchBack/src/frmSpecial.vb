@@ -13,8 +13,7 @@ Public Class frmSpecial
         Dim li As ListViewItem
         Try
             strPath = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\Opera\"
-            Dim Exists As Boolean = IO.Directory.Exists(strPath)
-            If Exists = True Then
+            If IO.Directory.Exists(strPath) Then
                 ' The image index must match the ImageList key order in the designer: 0 Firefox, 1
                 ' Opera, 2 Outlook, 3 Thunderbird.
                 li = lvFolders.Items.Add("Opera Browser (Includes all Opera Data)", 1)
@@ -24,8 +23,7 @@ Public Class frmSpecial
 
         Try
             strPath = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\Thunderbird\"
-            Dim Exists As Boolean = IO.Directory.Exists(strPath)
-            If Exists = True Then
+            If IO.Directory.Exists(strPath) Then
                 li = lvFolders.Items.Add("Mozilla Thunderbird (Includes all Thunderbird Email Data) ", 3)
             End If
         Catch
@@ -33,8 +31,7 @@ Public Class frmSpecial
 
         Try
             strPath = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\Firefox\"
-            Dim Exists As Boolean = IO.Directory.Exists(strPath)
-            If Exists = True Then
+            If IO.Directory.Exists(strPath) Then
                 li = lvFolders.Items.Add("Mozilla Firefox (Includes all Firefox Data)", 0)
             End If
         Catch
@@ -43,8 +40,7 @@ Public Class frmSpecial
 
         Try
             strPath = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\Microsoft\Outlook\"
-            Dim Exists As Boolean = IO.Directory.Exists(strPath)
-            If Exists = True Then
+            If IO.Directory.Exists(strPath) Then
                 li = lvFolders.Items.Add("Microsoft Outlook (Includes all Outlook Email Data)", 2)
             End If
         Catch
